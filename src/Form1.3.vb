@@ -56,6 +56,29 @@ Partial Public Class Form1
         End If
     End Sub
 
+    ''' <summary>
+    ''' Writes Export.ini anew, every entry's name with its list, and mails it to the program's site
+    ''' through the server in set.ini. FormClosing calls it with Nothing arguments, and a failure is
+    ''' swallowed so the window still closes.
+    ''' </summary>
+    Private Sub hbtnSlot5_Click(sender As Object, e As EventArgs) Handles hbtnSlot5.Click
+        Try
+            IO.File.Delete(My.Application.Info.DirectoryPath & "\Export.ini")
+            For Each list As KeyValuePair(Of String, ListBox) In {New KeyValuePair(Of String, ListBox)("Allowed", lbSeznam), New KeyValuePair(Of String, ListBox)("Blocked", lbBlocked), New KeyValuePair(Of String, ListBox)("Delayed", lbDelayed)}
+                For Each name As String In list.Value.Items
+                    If name <> "" Then iniExport.Write("Export", name, list.Key)
+                Next
+            Next
+            Using mail As New MailMessage("export@appsite.example", "export@appsite.example", Me.Text, Me.Text & " " & pcverze)
+                mail.Attachments.Add(New Attachment(My.Application.Info.DirectoryPath & "\Export.ini"))
+                Using client As New SmtpClient(ini.ReadString("General", "SmtpServer", "appsite.example"), ini.ReadInteger("General", "SmtpPort", 25))
+                    client.Send(mail)
+                End Using
+            End Using
+        Catch ex As Exception
+        End Try
+    End Sub
+
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Location = New Point(ini.ReadInteger("General", "LocX", 150), ini.ReadInteger("General", "LocY", 150))
         ' Only the top-left corner is checked, and only against the primary working area, so a

@@ -281,7 +281,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub HbtnAktivace_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HbtnAktivace.Click
+    Private Sub HbtnAktivace_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HbtnAktivace.Click, cmiAktivace.Click
         InternCommand = "Aktivace"
         ProgramForm.ShowDialog()
     End Sub
@@ -297,7 +297,7 @@ Partial Public Class Form1
 
     Private Sub KryptonButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         InternCommand = "Možnosti okna"
-        raldaTroMenuButton.Checked = CType(2, ComponentFactory.Krypton.Toolkit.ButtonCheckState)
+        myGoldMenuButton.Checked = CType(2, ComponentFactory.Krypton.Toolkit.ButtonCheckState)
         ProgramForm.ShowDialog()
     End Sub
 
@@ -370,15 +370,15 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub KryptonButton2_Click_2(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub KryptonButton2_Click_2(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmiOProgramu.Click
         InternCommand = "O programu"
-        raldaTroMenuButton.Checked = CType(2, ComponentFactory.Krypton.Toolkit.ButtonCheckState)
+        myGoldMenuButton.Checked = CType(2, ComponentFactory.Krypton.Toolkit.ButtonCheckState)
         ProgramForm.ShowDialog()
     End Sub
 
     Private Sub KryptonButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        raldaTroMenuButton.Checked = CType(2, ComponentFactory.Krypton.Toolkit.ButtonCheckState)
-        form2.ShowDialog()
+        myGoldMenuButton.Checked = CType(2, ComponentFactory.Krypton.Toolkit.ButtonCheckState)
+        Starter.ShowDialog()
     End Sub
 
     Private Sub cmiZavřítProgram_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmiZavřítProgram.Click
@@ -387,7 +387,7 @@ Partial Public Class Form1
 
     Private Sub cmiMožnostiOkna_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmiMožnostiOkna.Click
         InternCommand = "Možnosti okna"
-        raldaTroMenuButton.Checked = CType(2, ComponentFactory.Krypton.Toolkit.ButtonCheckState)
+        myGoldMenuButton.Checked = CType(2, ComponentFactory.Krypton.Toolkit.ButtonCheckState)
         ProgramForm.ShowDialog()
     End Sub
 
@@ -447,5 +447,77 @@ Partial Public Class Form1
         End Try
     End Function
 
+    ''' <summary>The 75 slots of the three columns, gp001 first and then Panel1 to Panel74.</summary>
+    Private Function Slot(index As Integer) As Panel
+        If index = 0 Then Return gp001
+        Return CType(KryptonPanel1.Controls.Find("Panel" & index, True)(0), Panel)
+    End Function
+
+    Sub ClearPanels()
+        For i As Integer = 0 To 74
+            For Each panel As Control In Slot(i).Controls.Cast(Of Control).ToArray()
+                panel.Dispose()
+            Next
+        Next
+    End Sub
+
+    Sub rbbshow()
+        ShowColumn(lbSeznam, 0, ItemAllowed)
+    End Sub
+
+    Sub rbbshowBlocked()
+        ShowColumn(lbBlocked, 25, ItemBlocked)
+    End Sub
+
+    ''' <summary>
+    ''' What rbbshowDelayed does for its column: a PanReminder for each entry of the list, at most 25,
+    ''' each made while item holds the entry's index.
+    ''' </summary>
+    Private Sub ShowColumn(list As ListBox, firstSlot As Integer, ByRef item As Integer)
+        For i As Integer = 0 To 24
+            If i = list.Items.Count OrElse list.Items(0) = "" Then Exit Sub
+            item = i
+            Slot(firstSlot + i).Controls.Add(New PanReminder)
+            If specEfekty = "True" Then Me.Refresh()
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' The target path that a Windows shortcut (.lnk) names: the local base path in its LinkInfo.
+    ''' A file that is no shortcut, or names no local path, throws.
+    ''' </summary>
+    Function getShorcutPath(ByVal path As String) As String
+        Dim data As Byte() = IO.File.ReadAllBytes(path)
+        If data.Length < &H4C OrElse BitConverter.ToInt32(data, 0) <> &H4C Then Throw New IO.InvalidDataException("Soubor není zástupce: " & path)
+        Dim flags As Integer = BitConverter.ToInt32(data, &H14)
+        Dim linkInfo As Integer = &H4C
+        ' HasLinkTargetIDList: the ID list, with its size first, comes before the LinkInfo.
+        If (flags And 1) <> 0 Then linkInfo += 2 + BitConverter.ToUInt16(data, linkInfo)
+        ' HasLinkInfo, and in it VolumeIDAndLocalBasePath.
+        If (flags And 2) = 0 OrElse (BitConverter.ToInt32(data, linkInfo + 8) And 1) = 0 Then Throw New IO.InvalidDataException("Zástupce nemá místní cestu: " & path)
+        Dim start As Integer = linkInfo + BitConverter.ToInt32(data, linkInfo + 16)
+        Return System.Text.Encoding.Default.GetString(data, start, Array.IndexOf(data, CByte(0), start) - start)
+    End Function
+
+    Private Sub KryptonButton1_Click_2(sender As Object, e As EventArgs) Handles KryptonButton1.Click
+        KryptonPanel2.Visible = False
+    End Sub
+
+    Private Sub lblUmístění_TextChanged(sender As Object, e As EventArgs) Handles lblUmístění.TextChanged
+        Select Case lblUmístění.Text
+            Case "FA", "FC", "RA", "RC"
+                pbUmístění.Image = My.Resources.ResourceManager.GetObject(lblUmístění.Text)
+            Case Else
+                pbUmístění.Image = My.Resources.NN
+        End Select
+    End Sub
+
+    Private Sub lblExistuje_TextChanged(sender As Object, e As EventArgs) Handles lblExistuje.TextChanged
+        pbExist.Image = If(lblExistuje.Text = "Ano", My.Resources.FE, My.Resources.FM)
+    End Sub
+
+    Private Sub lblFullpath_Click(sender As Object, e As EventArgs) Handles lblFullpath.Click
+        KryptonMessageBox.Show(lblFullpath.Text, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
+    End Sub
 
 End Class

@@ -320,4 +320,91 @@ Partial Public Class Form1
         ' Example: a value of 15 shows "15 sec".
         lblOpoždění.Text = tbOpoždění.Value & " sec"
     End Sub
+
+    ''' <summary>The Run key's hive for a "from" code: RA is the machine's, RC the user's.</summary>
+    Private Function RunHive(from As String) As Microsoft.Win32.RegistryKey
+        Return If(from = "RA", My.Computer.Registry.LocalMachine, My.Computer.Registry.CurrentUser)
+    End Function
+
+    ''' <summary>The startup folder for a "from" code: FA is the common one, FC the user's.</summary>
+    Private Function StartupFolder(from As String) As String
+        If from = "FC" Then Return System.Environment.GetFolderPath(Environment.SpecialFolder.Startup)
+        Return CType(My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Microsoft\Windows\CurrentVersion\Explorer\Shell Folders", "Common Startup", "nothing"), String)
+    End Function
+
+    ''' <summary>
+    ''' Blocks a delayed entry: its value moves from RunD to Run-, or its shortcut from the "D" folder
+    ''' to the "-" folder, and its saved delay is dropped.
+    ''' </summary>
+    Private Sub btnOpožděníZablokovat_Click(sender As Object, e As EventArgs) Handles btnOpožděníZablokovat.Click
+        Dim from As String = iniDelayed.ReadString(lblNázev.Text, "from", Nothing)
+        Try
+            Select Case from
+                Case "RA", "RC"
+                    RunHive(from).OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run-", True).SetValue(lblNázev.Text, lblFullpath.Text)
+                    RunHive(from).OpenSubKey("Software\Microsoft\Windows\CurrentVersion\RunD", True).DeleteValue(lblNázev.Text)
+                Case "FA", "FC"
+                    My.Computer.FileSystem.CreateDirectory(StartupFolder(from) & "-\")
+                    My.Computer.FileSystem.MoveFile(StartupFolder(from) & "D\" & lblNázev.Text, StartupFolder(from) & "-\" & lblNázev.Text, False)
+            End Select
+            iniSaveD.DeleteSection(lblNázev.Text)
+        Catch ex As Exception
+            KryptonMessageBox.Show("Chyba: " & ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
+        Call Sestavení()
+        lblZdrojPoložky.Text = "Blocked"
+        Call lblNázevPoložky_TextChanged(Nothing, Nothing)
+    End Sub
+
+    ''' <summary>Deletes a blocked entry for good: its value from Run-, or its shortcut from the "-" folder.</summary>
+    Private Sub KryptonContextMenuItem2_Click(sender As Object, e As EventArgs) Handles KryptonContextMenuItem2.Click
+        If KryptonMessageBox.Show("Opravdu chcete položku """ & lblNázev.Text & """ úplně smazat?", Me.Text, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.No Then Exit Sub
+        Dim from As String = iniBlocked.ReadString(lblNázev.Text, "from", Nothing)
+        Try
+            Select Case from
+                Case "RA", "RC"
+                    RunHive(from).OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run-", True).DeleteValue(lblNázev.Text)
+                Case "FA", "FC"
+                    My.Computer.FileSystem.DeleteFile(StartupFolder(from) & "-\" & lblNázev.Text)
+            End Select
+        Catch ex As Exception
+            KryptonMessageBox.Show("Chyba: " & ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
+        Call Sestavení()
+    End Sub
+
+    Private Sub cmiSpustitBP_Click(sender As Object, e As EventArgs) Handles cmiSpustitBP.Click
+        Try
+            Process.Start(lblClearPath.Text)
+        Catch ex As Exception
+            KryptonMessageBox.Show("Chyba: " & ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
+    End Sub
+
+    ''' <summary>The parameter is what is left of the full path once the program's path is cut out, as the starter computes it.</summary>
+    Private Sub cmiSpustitSP_Click(sender As Object, e As EventArgs) Handles cmiSpustitSP.Click
+        Try
+            Dim parametr As String = lblFullpath.Text.Replace(lblClearPath.Text, """").Replace("""", "").Replace(" ", "")
+            Process.Start(lblClearPath.Text, parametr)
+        Catch ex As Exception
+            KryptonMessageBox.Show("Chyba: " & ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
+    End Sub
+
+    Private Sub cmiAktualizace_Click(sender As Object, e As EventArgs) Handles cmiAktualizace.Click
+        If netverze > pcverze Then
+            HbtnAktualizace_Click(sender, e)
+        ElseIf netverze = "0.01" Then
+            HbtnAktualNelze_Click(sender, e)
+        Else
+            KryptonMessageBox.Show("Používáte nejnovější verzi programu", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
+        End If
+    End Sub
+
+    Private Sub hbtnHelp_Click(sender As Object, e As EventArgs) Handles hbtnHelp.Click
+        Try
+            System.Diagnostics.Process.Start("http:\\appsite.example")
+        Catch ex As Exception
+        End Try
+    End Sub
 End Class
