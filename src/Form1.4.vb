@@ -16,18 +16,20 @@ Partial Public Class Form1
 
         ' Each delete has its own Try, so a file that is absent or locked doesn't stop the other
         ' two from being removed.
+        ' The one-argument DeleteFile deletes for good without a dialog; Mono's Visual Basic runtime
+        ' runs its overload with UIOption and RecycleOption as DeleteDirectory, which fails on a file.
         Try
-            My.Computer.FileSystem.DeleteFile(My.Application.Info.DirectoryPath + "\tempBlocked.ini", FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
+            My.Computer.FileSystem.DeleteFile(My.Application.Info.DirectoryPath + "\tempBlocked.ini")
         Catch ex As Exception
 
         End Try
         Try
-            My.Computer.FileSystem.DeleteFile(My.Application.Info.DirectoryPath + "\tempItems.ini", FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
+            My.Computer.FileSystem.DeleteFile(My.Application.Info.DirectoryPath + "\tempItems.ini")
         Catch ex As Exception
 
         End Try
         Try
-            My.Computer.FileSystem.DeleteFile(My.Application.Info.DirectoryPath + "\tempDelayed.ini", FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
+            My.Computer.FileSystem.DeleteFile(My.Application.Info.DirectoryPath + "\tempDelayed.ini")
         Catch ex As Exception
 
         End Try

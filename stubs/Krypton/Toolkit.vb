@@ -449,7 +449,7 @@ Namespace ComponentFactory.Krypton.Toolkit
     Public Class KryptonGroupBox
         Inherits GroupBox
         Implements ISupportInitialize
-        Public ReadOnly Property Panel As New KryptonPanel With {.Dock = DockStyle.Fill}
+        Public ReadOnly Property Panel As New KryptonPanel
         Public ReadOnly Property StateCommon As New PaletteState
         Public ReadOnly Property Values As KryptonValues
         Public Property CaptionStyle As LabelStyle
@@ -457,6 +457,12 @@ Namespace ComponentFactory.Krypton.Toolkit
         Public Sub New()
             Controls.Add(Panel)
             Values = New KryptonValues(Function() Text, Sub(t) Text = t)
+        End Sub
+
+        ''' <summary>The panel fills the box inside its frame and heading.</summary>
+        Protected Overrides Sub OnResize(e As EventArgs)
+            MyBase.OnResize(e)
+            Panel.Bounds = DisplayRectangle
         End Sub
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
