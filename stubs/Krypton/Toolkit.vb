@@ -236,7 +236,6 @@ Namespace ComponentFactory.Krypton.Toolkit
         Private Shown As Boolean = True
         Private SpecType As PaletteButtonSpecStyle
         Private SpecEdge As PaletteRelativeEdgeAlign
-        Public Property UniqueName As String
         Public Property Style As PaletteButtonStyle
         Public Property Checked As ButtonCheckState
         Public Property AllowInheritExtraText As Boolean
@@ -291,6 +290,16 @@ Namespace ComponentFactory.Krypton.Toolkit
                 Item.Image = value
                 If value IsNot Nothing AndAlso Item.Tag IsNot Nothing Then Item.Text = ""
                 ShowGlyph()
+            End Set
+        End Property
+
+        ''' <summary>Also the name of the strip's button, by which it can be found.</summary>
+        Public Property UniqueName As String
+            Get
+                Return Item.Name
+            End Get
+            Set(value As String)
+                Item.Name = value
             End Set
         End Property
 
