@@ -107,6 +107,11 @@ Public Module Ui
         Wait(Function() Run(Function() Not form.timNeaktivováno.Enabled), 75)
         Run(Sub() form.Close())
         Wait(Function() Run(Function() form.IsDisposed))
+        ' The program ends with its main window; so do the dialog's and the starter's default instances.
+        Run(Sub()
+                Gold_StartupControl.My.MyProject.Forms.ProgramForm = Nothing
+                Gold_StartupControl.My.MyProject.Forms.Starter = Nothing
+            End Sub)
         Opened = Nothing
     End Sub
 
