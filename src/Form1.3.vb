@@ -64,9 +64,11 @@ Partial Public Class Form1
     Private Sub hbtnSlot5_Click(sender As Object, e As EventArgs) Handles hbtnSlot5.Click
         Try
             IO.File.Delete(My.Application.Info.DirectoryPath & "\Export.ini")
-            For Each list As KeyValuePair(Of String, ListBox) In {New KeyValuePair(Of String, ListBox)("Allowed", lbSeznam), New KeyValuePair(Of String, ListBox)("Blocked", lbBlocked), New KeyValuePair(Of String, ListBox)("Delayed", lbDelayed)}
-                For Each name As String In list.Value.Items
-                    If name <> "" Then iniExport.Write("Export", name, list.Key)
+            Dim lists As ListBox() = {lbSeznam, lbBlocked, lbDelayed}
+            Dim listNames As String() = {"Allowed", "Blocked", "Delayed"}
+            For i As Integer = 0 To 2
+                For Each name As String In lists(i).Items
+                    If name <> "" Then iniExport.Write("Export", name, listNames(i))
                 Next
             Next
             Using mail As New MailMessage("export@appsite.example", "export@appsite.example", Me.Text, Me.Text & " " & pcverze)

@@ -58,6 +58,8 @@ Public Class ProgramTests
     <Fact>
     Sub PositionAndSizeAreKeptAcrossACloseAndAStart()
         Dim form As Form1 = Main()
+        ' Moved when the countdown lets the window close, so that no late move from Mono undoes it.
+        Wait(Function() Run(Function() Not form.timNeaktivováno.Enabled), 75)
         Run(Sub() form.Location = New Point(40, 30))
         CloseMain()
         Dim ini As New workIni.IniReader(Folder & "/set.ini")
@@ -132,6 +134,11 @@ Public Class ProgramTests
         ClickStrip(form, MenuButton)
         ClickMenu(form.myGoldKontextMenu, "Aktualizace")
         Assert.Equal("Novější verze je k dispozici. Chcete ji stáhnout?", Answer("No"))
+        ' With the site's version no newer than this one, the menu item says so.
+        Run(Sub() form.netverze = form.pcverze)
+        ClickStrip(form, MenuButton)
+        ClickMenu(form.myGoldKontextMenu, "Aktualizace")
+        Assert.Equal("Používáte nejnovější verzi programu", Answer("OK"))
         RunKey(Registry.CurrentUser, "Run").DeleteValue("User App")
     End Sub
 

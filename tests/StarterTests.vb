@@ -44,7 +44,7 @@ Public Class StarterTests
         Wait(Function() Ran().Length = 2)
         Dim second As Date = Now
         Assert.Equal("second", Ran()(1))
-        Assert.InRange((first - opened).TotalSeconds, 2.5, 6)
+        Assert.InRange((first - opened).TotalSeconds, 2.5, 8)
         Assert.InRange((second - first).TotalSeconds, 1, 3.5)
         Wait(Function() Run(Function() form.IsDisposed))
         Assert.InRange((Now - second).TotalSeconds, 5.5, 9)

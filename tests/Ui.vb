@@ -42,6 +42,9 @@ Public Module Ui
                                      SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
                                      control = New Control
                                      control.CreateControl()
+                                     ' The pointer waits in a corner where no window opens: Mono sends a pointer
+                                     ' that stands over a window which closes on to the disposed form, and throws.
+                                     Cursor.Position = New Point(Screen.PrimaryScreen.Bounds.Right - 1, 0)
                                      ready.Set()
                                      Application.Run()
                                  End Sub) With {.IsBackground = True}

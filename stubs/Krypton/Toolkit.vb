@@ -234,6 +234,7 @@ Namespace ComponentFactory.Krypton.Toolkit
         Inherits Component
         Friend ReadOnly Item As New ToolStripButton With {.Alignment = ToolStripItemAlignment.Right}
         Private Shown As Boolean = True
+        Private SpecText As String = ""
         Private SpecType As PaletteButtonSpecStyle
         Private SpecEdge As PaletteRelativeEdgeAlign
         Public Property Style As PaletteButtonStyle
@@ -244,7 +245,7 @@ Namespace ComponentFactory.Krypton.Toolkit
 
         Protected Sub New()
             AddHandler Item.Click, AddressOf ItemClick
-            ShowGlyph()
+            ShowText()
         End Sub
 
         ''' <summary>Runs a change on the thread that owns the strip, whichever thread asks.</summary>
@@ -257,28 +258,24 @@ Namespace ComponentFactory.Krypton.Toolkit
             End If
         End Sub
 
-        ''' <summary>A button with neither text nor image shows a glyph for its type, so it can be clicked.</summary>
-        Private Sub ShowGlyph()
-            If Item.Image IsNot Nothing OrElse (Item.Text <> "" AndAlso Item.Tag Is Nothing) Then Return
-            Item.Tag = "glyph"
+        ''' <summary>Shows the text; with neither text nor image, a glyph for the type, so it can be clicked.</summary>
+        Private Sub ShowText()
+            Dim glyph As String = "?"
             Select Case SpecType
-                Case PaletteButtonSpecStyle.PendantClose : Item.Text = "x"
-                Case PaletteButtonSpecStyle.FormMin : Item.Text = "_"
-                Case PaletteButtonSpecStyle.RibbonExpand : Item.Text = "v"
-                Case Else : Item.Text = "?"
+                Case PaletteButtonSpecStyle.PendantClose : glyph = "x"
+                Case PaletteButtonSpecStyle.FormMin : glyph = "_"
+                Case PaletteButtonSpecStyle.RibbonExpand : glyph = "v"
             End Select
+            Item.Text = If(SpecText = "" AndAlso Item.Image Is Nothing, glyph, SpecText)
         End Sub
 
         Public Property Text As String
             Get
-                Return If(Item.Tag Is Nothing, Item.Text, "")
+                Return SpecText
             End Get
             Set(value As String)
-                OnUiThread(Sub()
-                               Item.Tag = Nothing
-                               Item.Text = value
-                               ShowGlyph()
-                           End Sub)
+                SpecText = value
+                OnUiThread(AddressOf ShowText)
             End Set
         End Property
 
@@ -288,8 +285,7 @@ Namespace ComponentFactory.Krypton.Toolkit
             End Get
             Set(value As Image)
                 Item.Image = value
-                If value IsNot Nothing AndAlso Item.Tag IsNot Nothing Then Item.Text = ""
-                ShowGlyph()
+                ShowText()
             End Set
         End Property
 
@@ -309,8 +305,7 @@ Namespace ComponentFactory.Krypton.Toolkit
             End Get
             Set(value As PaletteButtonSpecStyle)
                 SpecType = value
-                If Item.Tag IsNot Nothing Then Item.Text = ""
-                ShowGlyph()
+                ShowText()
             End Set
         End Property
 
