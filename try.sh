@@ -1,6 +1,6 @@
 #!/bin/sh
 # Starts one of the two programs as a user starts it: ./try.sh main, or ./try.sh starter.
-# It runs under Xvfb on display :99 (1280x1024) with MONO_IOMAP=all; the keys and the value that
+# It runs under Xvfb on display :77 (1280x1024) with MONO_IOMAP=all; the keys and the value that
 # every Windows has (the Run keys, and "Common Startup" naming /tmp/gsc/Startup) are made in Mono's
 # registry under /tmp/gsc; the stand-in site and mail server (stubs/site) listens on 127.0.0.1,
 # reached through http_proxy and through set.ini's SmtpServer and SmtpPort.
@@ -19,10 +19,10 @@ if ! grep -qs SmtpServer bin/set.ini; then
     sed -i 's/^\[General\]$/[General]\nSmtpServer=127.0.0.1\nSmtpPort=2525/' bin/set.ini
 fi
 pgrep -f "Site.exe 8080" >/dev/null || (mono stubs/site/bin/Debug/net48/Site.exe 8080 2525 > "$place/site.log" 2>&1 &)
-pgrep -f "Xvfb :99" >/dev/null || (Xvfb :99 -screen 0 1280x1024x24 > /dev/null 2>&1 &)
+pgrep -f "Xvfb :77" >/dev/null || (Xvfb :77 -screen 0 1280x1024x24 > /dev/null 2>&1 &)
 sleep 1
 program="Gold! StartupControl.exe"
 [ "$1" = starter ] && program="Gold! SC_Starter.exe"
 cd bin
-exec env DISPLAY=:99 HOME="$place/home" MONO_IOMAP=all MONO_REGISTRY_PATH="$place/registry" \
+exec env DISPLAY=:77 HOME="$place/home" MONO_IOMAP=all MONO_REGISTRY_PATH="$place/registry" \
     http_proxy=http://127.0.0.1:8080 mono "$program"

@@ -43,6 +43,7 @@ Partial Class ProgramForm
         Me.lblVerze = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
         Me.lblNejnovějšíVerze = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
         Me.HbtnAktivaceOnline = New ComponentFactory.Krypton.Toolkit.ButtonSpecAny()
+        Me.btnZavřít = New ComponentFactory.Krypton.Toolkit.KryptonButton()
         CType(Me.nudOpac, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
@@ -209,13 +210,23 @@ Partial Class ProgramForm
         Me.HbtnAktivaceOnline.UniqueName = "5A1C0E7B2D3F4A6B8C9D0E1F2A3B4C5D"
         Me.HbtnAktivaceOnline.Visible = False
         '
+        'btnZavřít
+        '
+        Me.btnZavřít.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        Me.btnZavřít.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.btnZavřít.Name = "btnZavřít"
+        Me.btnZavřít.Size = New System.Drawing.Size(400, 25)
+        Me.btnZavřít.Values.Text = "Zavřít"
+        '
         'ProgramForm
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ButtonSpecs.AddRange(New ComponentFactory.Krypton.Toolkit.ButtonSpecAny() {Me.HbtnAktivaceOnline})
-        Me.ClientSize = New System.Drawing.Size(400, 270)
+        Me.CancelButton = Me.btnZavřít
+        Me.ClientSize = New System.Drawing.Size(400, 295)
         Me.Controls.Add(Me.tcStránky)
+        Me.Controls.Add(Me.btnZavřít)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
         Me.MaximizeBox = False
         Me.MinimizeBox = False
@@ -251,4 +262,5 @@ Partial Class ProgramForm
     Friend WithEvents lblVerze As ComponentFactory.Krypton.Toolkit.KryptonLabel
     Friend WithEvents lblNejnovějšíVerze As ComponentFactory.Krypton.Toolkit.KryptonLabel
     Friend WithEvents HbtnAktivaceOnline As ComponentFactory.Krypton.Toolkit.ButtonSpecAny
+    Friend WithEvents btnZavřít As ComponentFactory.Krypton.Toolkit.KryptonButton
 End Class
