@@ -57,6 +57,9 @@ Public Class ProgramTests
 
     <Fact>
     Sub PositionAndSizeAreKeptAcrossACloseAndAStart()
+        ' A window whose taskbar or on-top setting changed has a new handle, and Mono then closes it
+        ' with its old position: the test starts from a fresh window.
+        CloseMain()
         Dim form As Form1 = Main()
         ' Moved when the countdown lets the window close, so that no late move from Mono undoes it.
         Wait(Function() Run(Function() Not form.timNeaktivováno.Enabled), 75)
