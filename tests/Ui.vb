@@ -135,15 +135,20 @@ Public Module Ui
         Return Run(Function() CType(GetType(KryptonContextMenu).GetField("Strip", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(menu), ContextMenuStrip))
     End Function
 
+    ''' <summary>The panels in a column's slots, each with the entry's name it shows; on the UI thread.</summary>
+    Private Function Panels(column As Control) As IEnumerable(Of KeyValuePair(Of String, PanReminder))
+        Return column.Controls.Cast(Of Control)().SelectMany(Function(slot) slot.Controls.OfType(Of PanReminder)()).Select(Function(p) New KeyValuePair(Of String, PanReminder)(p.Controls.OfType(Of Label)().First().Text, p))
+    End Function
+
     ''' <summary>The entries that a column of the main window shows, by their panels.</summary>
     Function Shown(column As Control) As String()
-        Return Run(Function() column.Controls.Cast(Of Control)().SelectMany(Function(slot) slot.Controls.OfType(Of PanReminder)()).Select(Function(p) p.Controls.OfType(Of Label)().First().Text).ToArray())
+        Return Run(Function() Panels(column).Select(Function(p) p.Key).ToArray())
     End Function
 
     ''' <summary>Clicks an entry's panel in a column, as a user selects it.</summary>
     Sub Choose(column As Control, name As String)
         Run(Sub()
-                Dim panel As PanReminder = column.Controls.Cast(Of Control)().SelectMany(Function(slot) slot.Controls.OfType(Of PanReminder)()).First(Function(p) p.Controls.OfType(Of Label)().First().Text = name)
+                Dim panel As PanReminder = Panels(column).First(Function(p) p.Key = name).Value
                 GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(panel, {EventArgs.Empty})
             End Sub)
     End Sub
