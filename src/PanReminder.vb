@@ -36,9 +36,13 @@ Public Class PanReminder
         AddHandler lblNázev.Click, AddressOf PanReminder_Click
     End Sub
 
-    ''' <summary>The list goes first, so the name's handler in Form1 reads the entry from that list.</summary>
+    ''' <summary>
+    ''' The list goes first, so the name's handler in Form1 reads the entry from that list. The name is
+    ''' cleared first, so that the handler runs even when Form1 already shows this name.
+    ''' </summary>
     Private Sub PanReminder_Click(sender As Object, e As EventArgs) Handles Me.Click
         Form1.lblZdrojPoložky.Text = Zdroj
+        Form1.lblNázev.Text = ""
         Form1.lblNázev.Text = Název
     End Sub
 

@@ -118,11 +118,21 @@ Public Class MoveTests
         Run(Sub() form.tbOpoždění.Value = 0)
         Click(form.KryptonButton3)
         Assert.Contains("Povolených položek", Answer("Yes"))
-        Wait(Function() RunKey(Registry.CurrentUser, "Run").GetValue("Retime user") IsNot Nothing)
+        ' The column is rebuilt once the move is done.
+        Wait(Function() Shown(form.FlowLayoutPanel2).Contains("Retime user"))
+        Assert.Equal(Script, RunKey(Registry.CurrentUser, "Run").GetValue("Retime user"))
         Assert.Null(RunKey(Registry.CurrentUser, "RunD").GetValue("Retime user"))
         Assert.Equal("", saved.ReadString("Retime user", "Del"))
-        Assert.Contains("Retime user", Shown(form.FlowLayoutPanel2))
-        RunKey(Registry.CurrentUser, "Run").DeleteValue("Retime user")
+        ' The details still name it, yet its panel in the allowed column brings its command back.
+        Choose(form.FlowLayoutPanel2, "Retime user")
+        Assert.Equal(Script, Run(Function() form.lblFullpath.Text))
+        Assert.Equal(Script, Run(Function() form.lblClearPath.Text))
+        Run(Sub() form.tbOpoždění.Value = 2)
+        Run(Sub() form.KryptonButton3.PerformClick())
+        Assert.Equal(Script, RunKey(Registry.CurrentUser, "RunD").GetValue("Retime user"))
+        Assert.Equal(Script, saved.ReadString("Retime user", "FP"))
+        RunKey(Registry.CurrentUser, "RunD").DeleteValue("Retime user")
+        saved.DeleteSection("Retime user")
     End Sub
 
     <Fact>
