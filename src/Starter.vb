@@ -198,7 +198,9 @@ Public Class Starter
     Private Sub cmiRozšířeníNaPlochu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmiRozšířeníNaPlochu.Click
         Try
 
-            Process.Start(My.Application.Info.DirectoryPath + "\Gold! StartupControl.exe")
+            ' Path.Combine joins with the folder separator of the system; under Mono a "\" joined here
+            ' would make the main program take the folder above as its own and fail to start.
+            Process.Start(IO.Path.Combine(My.Application.Info.DirectoryPath, "Gold! StartupControl.exe"))
 
         Catch ex As Exception
             KryptonMessageBox.Show("Chyba: " & ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)

@@ -18,11 +18,12 @@ Public Class StarterTests
         saved.Write(name, "CP", Script)
     End Sub
 
-    ''' <summary>The main program's processes that were started from this one, by their command line.</summary>
+    ''' <summary>The running main programs that were started from this test's folder, by their command line.</summary>
     Private Shared Function MainPrograms() As Process()
         Return Process.GetProcesses().Where(Function(p)
                                                 Try
-                                                    Return File.ReadAllText("/proc/" & p.Id & "/cmdline").Contains("Gold! StartupControl.exe")
+                                                    Dim command As String = File.ReadAllText("/proc/" & p.Id & "/cmdline")
+                                                    Return command.Contains(Folder) AndAlso command.Contains("Gold! StartupControl.exe")
                                                 Catch ex As IOException
                                                     Return False
                                                 End Try
@@ -78,6 +79,9 @@ Public Class StarterTests
         ClickStrip(form, MenuButton)
         ClickMenu(form.myGoldKontextMenu, "Spustit hlavní program")
         Wait(Function() MainPrograms().Length > 0)
+        ' A main program that cannot load its assemblies ends at once; a working one waits for its user.
+        Thread.Sleep(5000)
+        Assert.NotEmpty(MainPrograms())
         For Each program As Process In MainPrograms()
             program.Kill()
         Next
