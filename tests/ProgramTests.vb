@@ -89,6 +89,8 @@ Public Class ProgramTests
                 form.Hide()
                 form.niNotify.Visible = True
             End Sub)
+        ' A tray icon without an icon is not shown, and nothing could bring the window back.
+        Assert.NotNull(Run(Function() form.niNotify.Icon))
         Run(Sub() GetType(NotifyIcon).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form.niNotify, {EventArgs.Empty}))
         Assert.True(Run(Function() form.Visible AndAlso form.ShowInTaskbar AndAlso form.WindowState = FormWindowState.Normal))
         Assert.False(Run(Function() form.niNotify.Visible))
