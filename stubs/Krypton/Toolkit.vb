@@ -400,6 +400,24 @@ Namespace ComponentFactory.Krypton.Toolkit
             End If
             MyBase.OnLoad(e)
         End Sub
+
+        ''' <summary>
+        ''' Mono makes a shown form's window anew when ShowInTaskbar changes (on a restore from the
+        ''' tray, for one) and stacks its child windows in reverse; once it is done, they are stacked
+        ''' again by their order in Controls, so that a cover such as the licence countdown's stays
+        ''' in front.
+        ''' </summary>
+        Protected Overrides Sub OnHandleCreated(e As EventArgs)
+            MyBase.OnHandleCreated(e)
+            If RecreatingHandle Then BeginInvoke(Sub() Restack(Me))
+        End Sub
+
+        Private Shared Sub Restack(parent As Control)
+            For Each child As Control In parent.Controls.Cast(Of Control)().Reverse().ToArray()
+                child.BringToFront()
+                Restack(child)
+            Next
+        End Sub
     End Class
 
     Public Class KryptonPanel
