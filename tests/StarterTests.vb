@@ -81,8 +81,9 @@ Public Class StarterTests
         Wait(Function() MainPrograms().Length > 0)
         ' A main program that cannot load its assemblies ends at once; a working one waits for its user.
         Thread.Sleep(5000)
-        Assert.NotEmpty(MainPrograms())
-        For Each program As Process In MainPrograms()
+        Dim started As Process() = MainPrograms()
+        Assert.NotEmpty(started)
+        For Each program As Process In started
             program.Kill()
         Next
 
