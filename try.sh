@@ -3,7 +3,8 @@
 # It runs under Xvfb on display :77 (1280x1024) with MONO_IOMAP=all; the keys and the value that
 # every Windows has (the Run keys, and "Common Startup" naming /tmp/gsc/Startup) are made in Mono's
 # registry under /tmp/gsc; the stand-in site and mail server (stubs/site) listens on 127.0.0.1,
-# reached through http_proxy and through set.ini's SmtpServer and SmtpPort.
+# reached through http_proxy and through set.ini's SmtpServer and SmtpPort. Xvfb runs with -noreset, as
+# every program's start opens and closes the display once before its real connection.
 set -e
 cd "$(dirname "$0")"
 [ -f "bin/Gold! SC_Starter.exe" ] && [ -f stubs/site/bin/Debug/net48/Site.exe ] || dotnet build tests
@@ -19,7 +20,7 @@ if ! grep -qs SmtpServer bin/set.ini; then
     sed -i 's/^\[General\]$/[General]\nSmtpServer=127.0.0.1\nSmtpPort=2525/' bin/set.ini
 fi
 pgrep -f "Site.exe 8080" >/dev/null || (mono stubs/site/bin/Debug/net48/Site.exe 8080 2525 > "$place/site.log" 2>&1 &)
-pgrep -f "Xvfb :77" >/dev/null || (Xvfb :77 -screen 0 1280x1024x24 > /dev/null 2>&1 &)
+pgrep -f "Xvfb :77" >/dev/null || (Xvfb :77 -screen 0 1280x1024x24 -noreset > /dev/null 2>&1 &)
 sleep 1
 program="Gold! StartupControl.exe"
 [ "$1" = starter ] && program="Gold! SC_Starter.exe"
