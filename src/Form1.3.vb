@@ -83,9 +83,8 @@ Partial Public Class Form1
 
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Location = New Point(ini.ReadInteger("General", "LocX", 150), ini.ReadInteger("General", "LocY", 150))
-        ' Only the top-left corner is checked, and only against the primary working area, so a
-        ' window placed on a monitor left of or above it is reset too.
-        If Me.Location.X < 0 Or Me.Location.X > My.Computer.Screen.WorkingArea.Width Or Me.Location.Y < 0 Or Me.Location.Y > My.Computer.Screen.WorkingArea.Height Then
+        ' Only the top-left corner is checked: it must lie in the working area of one of the screens.
+        If Not Screen.AllScreens.Any(Function(s) s.WorkingArea.Contains(Me.Location)) Then
             KryptonMessageBox.Show("Pravděpodobně došlo k chybnému umístění okna. Jeho pozice byla resetována", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Me.Location = New Point(0, 0)
         End If
@@ -113,7 +112,7 @@ Partial Public Class Form1
             Case "2003 Office"
                 Me.KryptonPalette1.BasePaletteMode = ComponentFactory.Krypton.Toolkit.PaletteMode.ProfessionalSystem
             Case "SparkleBlue"
-                Me.KryptonPalette1.BasePaletteMode = ComponentFactory.Krypton.Toolkit.PaletteMode.Office2010Black
+                Me.KryptonPalette1.BasePaletteMode = ComponentFactory.Krypton.Toolkit.PaletteMode.SparkleBlue
             Case "System"
                 Me.KryptonPalette1.BasePaletteMode = ComponentFactory.Krypton.Toolkit.PaletteMode.Global
         End Select
@@ -171,6 +170,7 @@ Partial Public Class Form1
             End Try
             InternCommand = "Application.Exit"
             Application.Exit()
+            Exit Sub
         End Try
 
         Me.bgwAktualizaceAktivac.RunWorkerAsync()

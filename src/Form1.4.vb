@@ -105,15 +105,16 @@ Partial Public Class Form1
             End Try
             Dim pomoc3 As Boolean
             pomoc3 = False
-            ' Cuts the command at the first quote, space or hyphen found after the first dot,
-            ' scanning from index 1. For example, "C:\Program Files\App\app.exe" /min becomes
-            ' C:\Program Files\App\app.exe. The space in "Program Files" comes before any dot, so
-            ' it is kept, and the quote after ".exe" ends the path. A dot anywhere earlier, such
-            ' as in a folder name, arms the cut just the same.
+            ' Cuts the command at the first quote, space or hyphen found after a dot in the last
+            ' part of the path, scanning from index 1. For example, "C:\Program Files\App\app.exe"
+            ' /min becomes C:\Program Files\App\app.exe. The space in "Program Files" comes before
+            ' any dot, so it is kept, and the quote after ".exe" ends the path. A folder separator
+            ' after a dot, as in "C:\App.v2\My App\app.exe", disarms the cut again.
             Try
                 ' The loop has no exit of its own. It ends when y passes the end of the shortened
                 ' string and the indexer throws into the empty Catch.
                 For y As Integer = 1 To Integer.MaxValue
+                    If cesta(y) = "\" Or cesta(y) = "/" Then pomoc3 = False
                     If cesta(y) = "." Then
                         pomoc3 = True
                     End If
@@ -127,8 +128,10 @@ Partial Public Class Form1
 
             End Try
             iniItems.Write(av2.Items(a), "path", cesta)
-            ' FullPath keeps the registry value unchanged, with its quotes and arguments.
-            iniItems.Write(av2.Items(a), "FullPath", pomoc)
+            ' FullPath keeps the registry value unchanged, with its quotes and arguments. It is
+            ' written inside quotes of its own, which reading takes away, so a value that starts
+            ' and ends with a quote keeps them.
+            iniItems.Write(av2.Items(a), "FullPath", """" & pomoc & """")
 
         Next
 
@@ -150,6 +153,7 @@ Partial Public Class Form1
             pomoc3 = False
             Try
                 For y As Integer = 1 To Integer.MaxValue
+                    If cesta(y) = "\" Or cesta(y) = "/" Then pomoc3 = False
                     If cesta(y) = "." Then
                         pomoc3 = True
                     End If
@@ -163,7 +167,7 @@ Partial Public Class Form1
 
             End Try
             iniItems.Write(av2.Items(a), "path", cesta)
-            iniItems.Write(av2.Items(a), "FullPath", pomoc)
+            iniItems.Write(av2.Items(a), "FullPath", """" & pomoc & """")
         Next
 
         Try
@@ -173,16 +177,16 @@ Partial Public Class Form1
                 iniBlocked.Write(av2.Items(a), "from", "RA")
                 Dim cesta As String = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\Microsoft\Windows\CurrentVersion\Run-", av2.Items(a), Nothing)
                 Dim pomoc As String = cesta
-                ' Here the quote check is covered only by the outer Try. An empty or Nothing value
-                ' therefore ends the scan of this whole key, and the values after it are not
-                ' recorded.
-                If (cesta(0) = ControlChars.Quote) Then
+                ' An empty or Nothing value has no first character to check and is listed with an
+                ' empty path, as in the Run keys.
+                If (cesta <> "" AndAlso cesta(0) = ControlChars.Quote) Then
                     cesta = cesta.Remove(0, 1)
                 End If
                 Dim pomoc3 As Boolean
                 pomoc3 = False
                 Try
                     For y As Integer = 1 To Integer.MaxValue
+                        If cesta(y) = "\" Or cesta(y) = "/" Then pomoc3 = False
                         If cesta(y) = "." Then
                             pomoc3 = True
                         End If
@@ -196,7 +200,7 @@ Partial Public Class Form1
 
                 End Try
                 iniBlocked.Write(av2.Items(a), "path", cesta)
-                iniBlocked.Write(av2.Items(a), "FullPath", pomoc)
+                iniBlocked.Write(av2.Items(a), "FullPath", """" & pomoc & """")
             Next
         Catch ex As Exception
 
@@ -210,13 +214,14 @@ Partial Public Class Form1
                 iniBlocked.Write(av2.Items(a), "from", "RC")
                 Dim cesta As String = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Run-", av2.Items(a), Nothing)
                 Dim pomoc As String = cesta
-                If (cesta(0) = ControlChars.Quote) Then
+                If (cesta <> "" AndAlso cesta(0) = ControlChars.Quote) Then
                     cesta = cesta.Remove(0, 1)
                 End If
                 Dim pomoc3 As Boolean
                 pomoc3 = False
                 Try
                     For y As Integer = 1 To Integer.MaxValue
+                        If cesta(y) = "\" Or cesta(y) = "/" Then pomoc3 = False
                         If cesta(y) = "." Then
                             pomoc3 = True
                         End If
@@ -230,7 +235,7 @@ Partial Public Class Form1
 
                 End Try
                 iniBlocked.Write(av2.Items(a), "path", cesta)
-                iniBlocked.Write(av2.Items(a), "FullPath", pomoc)
+                iniBlocked.Write(av2.Items(a), "FullPath", """" & pomoc & """")
             Next
         Catch ex As Exception
 
@@ -286,13 +291,14 @@ Partial Public Class Form1
                 iniDelayed.Write(av2.Items(a), "from", "RA")
                 Dim cesta As String = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\Microsoft\Windows\CurrentVersion\RunD", av2.Items(a), Nothing)
                 Dim pomoc As String = cesta
-                If (cesta(0) = ControlChars.Quote) Then
+                If (cesta <> "" AndAlso cesta(0) = ControlChars.Quote) Then
                     cesta = cesta.Remove(0, 1)
                 End If
                 Dim pomoc3 As Boolean
                 pomoc3 = False
                 Try
                     For y As Integer = 1 To Integer.MaxValue
+                        If cesta(y) = "\" Or cesta(y) = "/" Then pomoc3 = False
                         If cesta(y) = "." Then
                             pomoc3 = True
                         End If
@@ -306,7 +312,7 @@ Partial Public Class Form1
 
                 End Try
                 iniDelayed.Write(av2.Items(a), "path", cesta)
-                iniDelayed.Write(av2.Items(a), "FullPath", pomoc)
+                iniDelayed.Write(av2.Items(a), "FullPath", """" & pomoc & """")
             Next
         Catch ex As Exception
 
@@ -319,13 +325,14 @@ Partial Public Class Form1
                 iniDelayed.Write(av2.Items(a), "from", "RC")
                 Dim cesta As String = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\RunD", av2.Items(a), Nothing)
                 Dim pomoc As String = cesta
-                If (cesta(0) = ControlChars.Quote) Then
+                If (cesta <> "" AndAlso cesta(0) = ControlChars.Quote) Then
                     cesta = cesta.Remove(0, 1)
                 End If
                 Dim pomoc3 As Boolean
                 pomoc3 = False
                 Try
                     For y As Integer = 1 To Integer.MaxValue
+                        If cesta(y) = "\" Or cesta(y) = "/" Then pomoc3 = False
                         If cesta(y) = "." Then
                             pomoc3 = True
                         End If
@@ -339,7 +346,7 @@ Partial Public Class Form1
 
                 End Try
                 iniDelayed.Write(av2.Items(a), "path", cesta)
-                iniDelayed.Write(av2.Items(a), "FullPath", pomoc)
+                iniDelayed.Write(av2.Items(a), "FullPath", """" & pomoc & """")
             Next
         Catch ex As Exception
 

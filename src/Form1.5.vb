@@ -198,8 +198,10 @@ Partial Public Class Form1
                 netverze = LineInput(1)
                 FileClose(1)
             Catch ex As Exception
+                FileClose(1)
                 netverze = "0.01"
-                HbtnAktualNelze.Visible = True
+                ' This runs on the worker's thread; the button belongs to the window's.
+                Invoke(Sub() HbtnAktualNelze.Visible = True)
             End Try
         Catch ex2 As Exception
             netverze = "0.01"
@@ -245,7 +247,7 @@ Partial Public Class Form1
     Private Sub HbtnAktualizace_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HbtnAktualizace.Click
         If KryptonMessageBox.Show("Novější verze je k dispozici. Chcete ji stáhnout?", Me.Text, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = System.Windows.Forms.DialogResult.Yes Then
             Dim web As New WebBrowser
-            web.Url = New Uri("http://appsite.example/download/gsc.exe")
+            web.Url = New Uri("https://appsite.example/download/gsc.exe")
         End If
     End Sub
 
@@ -438,12 +440,13 @@ Partial Public Class Form1
 
     Public Function iconimage(ByVal path As String, ByVal width As Integer, ByVal height As Integer) As Image
         Try
-            Dim ico As Icon = Icon.ExtractAssociatedIcon(path)
-            iconimage = ico.ToBitmap
-            Dim img As Image = iconimage
-            iconimage = New Bitmap(img, width, height)
+            Using ico As Icon = Icon.ExtractAssociatedIcon(path), img As Image = ico.ToBitmap
+                iconimage = New Bitmap(img, width, height)
+            End Using
             ikona = iconimage
         Catch ex As Exception
+            ' The caller shows its placeholder rather than the icon of the entry before.
+            Throw
         End Try
     End Function
 

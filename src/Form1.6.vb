@@ -93,14 +93,15 @@ Partial Public Class Form1
                 Try
                     My.Computer.FileSystem.MoveFile(ttt & "-\" & lblNázev.Text, ttt & "\" & lblNázev.Text, False)
                 Catch ex As Exception
+                    mv = False
                     KryptonMessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End Try
         End Select
         Call Sestavení()
        
         ' Setting the text raises TextChanged, which refreshes the image and the buttons. It does
-        ' not fire if the text already reads "Allowed".
-        lblZdrojPoložky.Text = "Allowed"
+        ' not fire if the text already reads "Allowed". A move that failed leaves the entry blocked.
+        If mv Then lblZdrojPoložky.Text = "Allowed"
 
         Call lblNázevPoložky_TextChanged(Nothing, Nothing)
     End Sub
@@ -169,7 +170,7 @@ Partial Public Class Form1
                 End Try
         End Select
         Call Sestavení()
-        lblZdrojPoložky.Text = "Blocked"
+        If mv Then lblZdrojPoložky.Text = "Blocked"
         Call lblNázevPoložky_TextChanged(Nothing, Nothing)
       
     End Sub
@@ -185,6 +186,7 @@ Partial Public Class Form1
             KryptonMessageBox.Show("Tuto položku není možné opozdit", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Exit Sub
         End If
+        Dim mv As Boolean = True
 
         ' Delayed entries are parked in the RunD key, or in a sibling folder with "D" appended.
         ' They read their origin from the delayed list.
@@ -192,7 +194,6 @@ Partial Public Class Form1
 
 
             If KryptonMessageBox.Show("Zadali jste opoždění 0 sekund. Přesunout položku do ""Povolených položek""?", Me.Text, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.No Then Exit Sub
-            Dim mv As Boolean = True
 
             Select Case iniDelayed.ReadString(lblNázev.Text, "from", Nothing)
                 Case "RA"
@@ -234,6 +235,7 @@ Partial Public Class Form1
                     Try
                         My.Computer.FileSystem.MoveFile(ttt & "D\" & lblNázev.Text, ttt & "\" & lblNázev.Text, False)
                     Catch ex As Exception
+                        mv = False
                         KryptonMessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
                     End Try
             End Select
@@ -245,7 +247,7 @@ Partial Public Class Form1
         ElseIf lblZdrojPoložky.Text = "Delayed" Then
             ' Del is the trackbar value in seconds, matching the " sec" label.
             iniSaveD.Write(lblNázev.Text, "Del", tbOpoždění.Value)
-            iniSaveD.Write(lblNázev.Text, "FP", lblFullpath.Text)
+            iniSaveD.Write(lblNázev.Text, "FP", """" & lblFullpath.Text & """")
             iniSaveD.Write(lblNázev.Text, "CP", lblClearPath.Text)
 
         Else
@@ -257,7 +259,6 @@ Partial Public Class Form1
             Catch ex As Exception
                 KryptonMessageBox.Show("Chyba: " & ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
-            Dim mv As Boolean = True
             Select Case iniItems.ReadString(lblNázev.Text, "from", Nothing)
                 Case "RA"
                     Try
@@ -307,12 +308,14 @@ Partial Public Class Form1
                     End Try
             End Select
             iniSaveD.Write(lblNázev.Text, "Del", tbOpoždění.Value)
-            iniSaveD.Write(lblNázev.Text, "FP", lblFullpath.Text)
+            iniSaveD.Write(lblNázev.Text, "FP", """" & lblFullpath.Text & """")
             iniSaveD.Write(lblNázev.Text, "CP", lblClearPath.Text)
 
         End If
         Call Sestavení()
-        lblZdrojPoložky.Text = "Delayed"
+        ' With a delay of 0 the entry has gone back to the allowed ones. A move that failed leaves
+        ' the entry where it was.
+        If mv Then lblZdrojPoložky.Text = If(tbOpoždění.Value = 0, "Allowed", "Delayed")
         Call lblNázevPoložky_TextChanged(Nothing, Nothing)
     End Sub
 
@@ -338,6 +341,7 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub btnOpožděníZablokovat_Click(sender As Object, e As EventArgs) Handles btnOpožděníZablokovat.Click
         Dim from As String = iniDelayed.ReadString(lblNázev.Text, "from", Nothing)
+        Dim mv As Boolean = True
         Try
             Select Case from
                 Case "RA", "RC"
@@ -349,10 +353,11 @@ Partial Public Class Form1
             End Select
             iniSaveD.DeleteSection(lblNázev.Text)
         Catch ex As Exception
+            mv = False
             KryptonMessageBox.Show("Chyba: " & ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
         Call Sestavení()
-        lblZdrojPoložky.Text = "Blocked"
+        If mv Then lblZdrojPoložky.Text = "Blocked"
         Call lblNázevPoložky_TextChanged(Nothing, Nothing)
     End Sub
 
@@ -384,7 +389,7 @@ Partial Public Class Form1
     ''' <summary>The parameter is what is left of the full path once the program's path is cut out, as the starter computes it.</summary>
     Private Sub cmiSpustitSP_Click(sender As Object, e As EventArgs) Handles cmiSpustitSP.Click
         Try
-            Dim parametr As String = lblFullpath.Text.Replace(lblClearPath.Text, """").Replace("""", "").Replace(" ", "")
+            Dim parametr As String = lblFullpath.Text.Replace(lblClearPath.Text, """").TrimStart(""""c).Trim()
             Process.Start(lblClearPath.Text, parametr)
         Catch ex As Exception
             KryptonMessageBox.Show("Chyba: " & ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)

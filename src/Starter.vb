@@ -26,7 +26,7 @@ Public Class Starter
             Form1.KryptonPalette1.BasePaletteMode = ComponentFactory.Krypton.Toolkit.PaletteMode.ProfessionalSystem
 
         ElseIf Calib = "SparkleBlue" Then
-            Form1.KryptonPalette1.BasePaletteMode = ComponentFactory.Krypton.Toolkit.PaletteMode.Office2010Black
+            Form1.KryptonPalette1.BasePaletteMode = ComponentFactory.Krypton.Toolkit.PaletteMode.SparkleBlue
         ElseIf Calib = "System" Then
             Form1.KryptonPalette1.BasePaletteMode = ComponentFactory.Krypton.Toolkit.PaletteMode.Global
         End If
@@ -107,10 +107,10 @@ Public Class Starter
                     Dim Params(2) As String
                     Params(0) = iniSaveD.ReadString(ListBox1.Items.Item(lastStart).ToString.Remove(0, 4), "FP", "")
                     ' The program path (CP) is cut out of the full command line (FP) to leave the
-                    ' arguments, e.g. FP "C:\a.exe" -x with CP C:\a.exe gives -x. Every quote and
-                    ' space is removed as well.
+                    ' arguments, e.g. FP "C:\a.exe" -x "a b" with CP C:\a.exe gives -x "a b". Only the
+                    ' quotes and spaces before the arguments are removed.
                     Params(2) = Params(0).Replace(iniSaveD.ReadString(ListBox1.Items.Item(lastStart).ToString.Remove(0, 4), "CP", ""), """")
-                    Params(2) = Params(2).ToString.Replace("""", "").Replace(" ", "")
+                    Params(2) = Params(2).ToString.TrimStart(""""c).Trim()
                     Process.Start(iniSaveD.ReadString(ListBox1.Items.Item(lastStart).ToString.Remove(0, 4), "CP", ""), Params(2))
 
                     ' Counts only successful starts. If one fails, the done state is never reached
@@ -157,18 +157,18 @@ Public Class Starter
     End Sub
 
     ''' <summary>
-    ''' On failure it returns Nothing and leaves ikona unchanged, so callers reading ikona get the
-    ''' last icon that loaded.
+    ''' On failure it throws, so callers show their placeholder rather than the last icon that
+    ''' loaded.
     ''' </summary>
     Public Function iconimage(ByVal path As String, ByVal width As Integer, ByVal height As Integer) As Image
         Dim bmp As Image = Nothing
         Try
-            Dim exeIcon As Icon = System.Drawing.Icon.ExtractAssociatedIcon(path)
-            bmp = exeIcon.ToBitmap
-            bmp = New Bitmap(bmp, width, height)
+            Using exeIcon As Icon = System.Drawing.Icon.ExtractAssociatedIcon(path), full As Image = exeIcon.ToBitmap
+                bmp = New Bitmap(full, width, height)
+            End Using
             ikona = bmp
         Catch ex As Exception
-
+            Throw
         End Try
         Return bmp
     End Function

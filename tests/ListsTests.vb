@@ -59,7 +59,8 @@ Public Class ListsTests
 
     <Fact>
     Sub ClickingAnEntryShowsItsDetailsAndTheButtonsForItsState()
-        RunKey(Registry.CurrentUser, "Run").SetValue("Detail user", """" & Script & """ -d")
+        RunKey(Registry.CurrentUser, "Run").SetValue("Detail user", """" & Script & """ ""-d""")
+        RunKey(Registry.CurrentUser, "Run").SetValue("Detail folder", Folder & "/App.v2/My App/app.sh -f")
         WriteShortcut(Startup & "/Detail shortcut.lnk", Folder & "/missing.sh")
         Reload()
         Dim form As Form1 = Main()
@@ -67,7 +68,7 @@ Public Class ListsTests
         Run(Sub()
                 Assert.Equal("Detail user", form.lblNázev.Text)
                 Assert.Equal(Script, form.lblClearPath.Text)
-                Assert.Equal("""" & Script & """ -d", form.lblFullpath.Text)
+                Assert.Equal("""" & Script & """ ""-d""", form.lblFullpath.Text)
                 Assert.Equal("RC", form.lblUmístění.Text)
                 Assert.Equal("Ano", form.lblExistuje.Text)
                 Assert.True(form.btnBlokovat.Enabled)
@@ -79,7 +80,10 @@ Public Class ListsTests
                 Assert.NotNull(form.KryptonGroup1.StateCommon.Back.Image)
             End Sub)
         Post(Sub() GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form.lblFullpath, {EventArgs.Empty}))
-        Assert.Equal("""" & Script & """ -d", Answer("OK"))
+        Assert.Equal("""" & Script & """ ""-d""", Answer("OK"))
+        ' A dot in a folder name does not cut the program's path at a later space.
+        Choose(form.FlowLayoutPanel2, "Detail folder")
+        Assert.Equal(Folder & "/App.v2/My App/app.sh", Run(Function() form.lblClearPath.Text))
         Choose(form.FlowLayoutPanel2, "Detail shortcut.lnk")
         Run(Sub()
                 Assert.Equal(Folder & "/missing.sh", form.lblClearPath.Text)
@@ -89,6 +93,7 @@ Public Class ListsTests
                 Assert.Equal(Gold_StartupControl.My.Resources.FM.GetPixel(0, 0), CType(form.pbExist.Image, Bitmap).GetPixel(0, 0))
             End Sub)
         RunKey(Registry.CurrentUser, "Run").DeleteValue("Detail user")
+        RunKey(Registry.CurrentUser, "Run").DeleteValue("Detail folder")
         File.Delete(Startup & "/Detail shortcut.lnk")
     End Sub
 

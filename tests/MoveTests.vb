@@ -123,7 +123,8 @@ Public Class MoveTests
         Assert.Equal(Script, RunKey(Registry.CurrentUser, "Run").GetValue("Retime user"))
         Assert.Null(RunKey(Registry.CurrentUser, "RunD").GetValue("Retime user"))
         Assert.Equal("", saved.ReadString("Retime user", "Del"))
-        ' The details still name it, yet its panel in the allowed column brings its command back.
+        ' The details show it as allowed, and so does its panel in the allowed column.
+        Assert.True(Run(Function() form.lblZdrojPoložky.Text = "Allowed" AndAlso form.btnBlokovat.Enabled AndAlso form.lblFullpath.Text = Script))
         Choose(form.FlowLayoutPanel2, "Retime user")
         Assert.Equal(Script, Run(Function() form.lblFullpath.Text))
         Assert.Equal(Script, Run(Function() form.lblClearPath.Text))
@@ -161,7 +162,7 @@ Public Class MoveTests
 
     <Fact>
     Sub AnEntryRunsNowWithoutAndWithItsParameter()
-        RunKey(Registry.CurrentUser, "Run").SetValue("Now user", """" & Script & """ now")
+        RunKey(Registry.CurrentUser, "Run").SetValue("Now user", """" & Script & """ now ""and later""")
         Reload()
         Dim form As Form1 = Main()
         Choose(form.FlowLayoutPanel2, "Now user")
@@ -173,7 +174,7 @@ Public Class MoveTests
         Click(form.KryptonDropButton1)
         ClickMenu(form.cmSpustit, "S parametrem")
         Wait(Function() Ran().Length = before + 2)
-        Assert.Equal("now", Ran().Last())
+        Assert.Equal("now and later", Ran().Last())
         RunKey(Registry.CurrentUser, "Run").DeleteValue("Now user")
         Run(Sub() form.lblClearPath.Text = Folder & "/missing.sh")
         Click(form.KryptonDropButton1)

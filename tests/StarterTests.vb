@@ -34,7 +34,7 @@ Public Class StarterTests
     Sub ItStartsTheDelayedEntriesAtTheirDelaysWithTheirParametersAndClosesSevenSecondsAfterTheLast()
         File.Delete(Folder & "/SaveD.ini")
         File.Delete(Folder & "/ran.txt")
-        Delay("Second", 3, Script & " second")
+        Delay("Second", 3, Script & " second ""and third""")
         Delay("First", 1, """" & Script & """ first")
         Dim opened As Date = Now
         Dim form As Starter = Open()
@@ -44,7 +44,7 @@ Public Class StarterTests
         Assert.Equal("first", Ran()(0))
         Wait(Function() Ran().Length = 2)
         Dim second As Date = Now
-        Assert.Equal("second", Ran()(1))
+        Assert.Equal("second and third", Ran()(1))
         Assert.InRange((first - opened).TotalSeconds, 2.5, 8)
         Assert.InRange((second - first).TotalSeconds, 1, 3.5)
         Wait(Function() Run(Function() form.IsDisposed))

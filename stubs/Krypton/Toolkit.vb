@@ -12,6 +12,7 @@ Namespace ComponentFactory.Krypton.Toolkit
         Office2010Blue
         Office2010Silver
         Office2010Black
+        SparkleBlue
     End Enum
 
     Public Enum PaletteModeManager
