@@ -48,9 +48,9 @@ Partial Class Form1
         Me.Panel73 = New System.Windows.Forms.Panel()
         Me.Panel74 = New System.Windows.Forms.Panel()
         Me.lblVarDel = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
-        Me.bgSlot5 = New ComponentFactory.Krypton.Toolkit.KryptonHeaderGroup()
+        Me.bgInformaceOPoložce = New ComponentFactory.Krypton.Toolkit.KryptonHeaderGroup()
         Me.ButtonSpecHeaderGroup3 = New ComponentFactory.Krypton.Toolkit.ButtonSpecHeaderGroup()
-        Me.hbtnSlot5 = New ComponentFactory.Krypton.Toolkit.ButtonSpecHeaderGroup()
+        Me.hbtnExport = New ComponentFactory.Krypton.Toolkit.ButtonSpecHeaderGroup()
         Me.btnPovolit = New ComponentFactory.Krypton.Toolkit.KryptonButton()
         Me.btnBlokovat = New ComponentFactory.Krypton.Toolkit.KryptonButton()
         Me.lblFullpath = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
@@ -174,9 +174,9 @@ Partial Class Form1
         Me.KryptonHeaderGroup3.Panel.SuspendLayout()
         Me.KryptonHeaderGroup3.SuspendLayout()
         Me.FlowLayoutPanel3.SuspendLayout()
-        CType(Me.bgSlot5, System.ComponentModel.ISupportInitialize).BeginInit()
-        Me.bgSlot5.Panel.SuspendLayout()
-        Me.bgSlot5.SuspendLayout()
+        CType(Me.bgInformaceOPoložce, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.bgInformaceOPoložce.Panel.SuspendLayout()
+        Me.bgInformaceOPoložce.SuspendLayout()
         CType(Me.pbExist, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.pbUmístění, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.panOdloženo, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -238,7 +238,7 @@ Partial Class Form1
         Me.KryptonPanel1.Controls.Add(Me.KryptonGroup2)
         Me.KryptonPanel1.Controls.Add(Me.lbDelayed)
         Me.KryptonPanel1.Controls.Add(Me.KryptonHeaderGroup3)
-        Me.KryptonPanel1.Controls.Add(Me.bgSlot5)
+        Me.KryptonPanel1.Controls.Add(Me.bgInformaceOPoložce)
         Me.KryptonPanel1.Controls.Add(Me.lbBlocked)
         Me.KryptonPanel1.Controls.Add(Me.KryptonHeaderGroup2)
         Me.KryptonPanel1.Controls.Add(Me.lbSeznam)
@@ -593,40 +593,40 @@ Partial Class Form1
     " nebo smažte."
         Me.lblVarDel.Visible = False
         '
-        'bgSlot5
+        'bgInformaceOPoložce
         '
-        Me.bgSlot5.ButtonSpecs.AddRange(New ComponentFactory.Krypton.Toolkit.ButtonSpecHeaderGroup() {Me.ButtonSpecHeaderGroup3, Me.hbtnSlot5})
-        Me.bgSlot5.HeaderPositionSecondary = ComponentFactory.Krypton.Toolkit.VisualOrientation.Top
-        Me.bgSlot5.Location = New System.Drawing.Point(1, 517)
-        Me.bgSlot5.Margin = New System.Windows.Forms.Padding(0, 0, 0, 3)
-        Me.bgSlot5.MaximumSize = New System.Drawing.Size(964, 225)
-        Me.bgSlot5.Name = "bgSlot5"
+        Me.bgInformaceOPoložce.ButtonSpecs.AddRange(New ComponentFactory.Krypton.Toolkit.ButtonSpecHeaderGroup() {Me.ButtonSpecHeaderGroup3, Me.hbtnExport})
+        Me.bgInformaceOPoložce.HeaderPositionSecondary = ComponentFactory.Krypton.Toolkit.VisualOrientation.Top
+        Me.bgInformaceOPoložce.Location = New System.Drawing.Point(1, 517)
+        Me.bgInformaceOPoložce.Margin = New System.Windows.Forms.Padding(0, 0, 0, 3)
+        Me.bgInformaceOPoložce.MaximumSize = New System.Drawing.Size(964, 225)
+        Me.bgInformaceOPoložce.Name = "bgInformaceOPoložce"
         '
-        'bgSlot5.Panel
+        'bgInformaceOPoložce.Panel
         '
-        Me.bgSlot5.Panel.Controls.Add(Me.btnPovolit)
-        Me.bgSlot5.Panel.Controls.Add(Me.btnBlokovat)
-        Me.bgSlot5.Panel.Controls.Add(Me.lblFullpath)
-        Me.bgSlot5.Panel.Controls.Add(Me.KryptonLabel4)
-        Me.bgSlot5.Panel.Controls.Add(Me.KryptonLabel3)
-        Me.bgSlot5.Panel.Controls.Add(Me.KryptonLabel2)
-        Me.bgSlot5.Panel.Controls.Add(Me.pbExist)
-        Me.bgSlot5.Panel.Controls.Add(Me.pbUmístění)
-        Me.bgSlot5.Panel.Controls.Add(Me.lblExistuje)
-        Me.bgSlot5.Panel.Controls.Add(Me.KryptonDropButton1)
-        Me.bgSlot5.Panel.Controls.Add(Me.panOdloženo)
-        Me.bgSlot5.Panel.Controls.Add(Me.lblUmístění)
-        Me.bgSlot5.Panel.Controls.Add(Me.KryptonLabel1)
-        Me.bgSlot5.Panel.Controls.Add(Me.PictureBox1)
-        Me.bgSlot5.Panel.Controls.Add(Me.lblZdrojPoložky)
-        Me.bgSlot5.Panel.Controls.Add(Me.lblClearPath)
-        Me.bgSlot5.Panel.Controls.Add(Me.KryptonGroup1)
-        Me.bgSlot5.Panel.Controls.Add(Me.lblNázev)
-        Me.bgSlot5.Size = New System.Drawing.Size(909, 163)
-        Me.bgSlot5.TabIndex = 5
-        Me.bgSlot5.ValuesPrimary.Heading = "Informace o položce"
-        Me.bgSlot5.ValuesPrimary.Image = CType(resources.GetObject("bgSlot5.ValuesPrimary.Image"), System.Drawing.Image)
-        Me.bgSlot5.ValuesSecondary.Heading = "Přesnější onformace o položce"
+        Me.bgInformaceOPoložce.Panel.Controls.Add(Me.btnPovolit)
+        Me.bgInformaceOPoložce.Panel.Controls.Add(Me.btnBlokovat)
+        Me.bgInformaceOPoložce.Panel.Controls.Add(Me.lblFullpath)
+        Me.bgInformaceOPoložce.Panel.Controls.Add(Me.KryptonLabel4)
+        Me.bgInformaceOPoložce.Panel.Controls.Add(Me.KryptonLabel3)
+        Me.bgInformaceOPoložce.Panel.Controls.Add(Me.KryptonLabel2)
+        Me.bgInformaceOPoložce.Panel.Controls.Add(Me.pbExist)
+        Me.bgInformaceOPoložce.Panel.Controls.Add(Me.pbUmístění)
+        Me.bgInformaceOPoložce.Panel.Controls.Add(Me.lblExistuje)
+        Me.bgInformaceOPoložce.Panel.Controls.Add(Me.KryptonDropButton1)
+        Me.bgInformaceOPoložce.Panel.Controls.Add(Me.panOdloženo)
+        Me.bgInformaceOPoložce.Panel.Controls.Add(Me.lblUmístění)
+        Me.bgInformaceOPoložce.Panel.Controls.Add(Me.KryptonLabel1)
+        Me.bgInformaceOPoložce.Panel.Controls.Add(Me.PictureBox1)
+        Me.bgInformaceOPoložce.Panel.Controls.Add(Me.lblZdrojPoložky)
+        Me.bgInformaceOPoložce.Panel.Controls.Add(Me.lblClearPath)
+        Me.bgInformaceOPoložce.Panel.Controls.Add(Me.KryptonGroup1)
+        Me.bgInformaceOPoložce.Panel.Controls.Add(Me.lblNázev)
+        Me.bgInformaceOPoložce.Size = New System.Drawing.Size(909, 163)
+        Me.bgInformaceOPoložce.TabIndex = 5
+        Me.bgInformaceOPoložce.ValuesPrimary.Heading = "Informace o položce"
+        Me.bgInformaceOPoložce.ValuesPrimary.Image = CType(resources.GetObject("bgInformaceOPoložce.ValuesPrimary.Image"), System.Drawing.Image)
+        Me.bgInformaceOPoložce.ValuesSecondary.Heading = "Přesnější onformace o položce"
         '
         'ButtonSpecHeaderGroup3
         '
@@ -634,11 +634,11 @@ Partial Class Form1
         Me.ButtonSpecHeaderGroup3.Image = CType(resources.GetObject("ButtonSpecHeaderGroup3.Image"), System.Drawing.Image)
         Me.ButtonSpecHeaderGroup3.UniqueName = "804125304DEB4171678D0269417FEF1E"
         '
-        'hbtnSlot5
+        'hbtnExport
         '
-        Me.hbtnSlot5.Type = ComponentFactory.Krypton.Toolkit.PaletteButtonSpecStyle.RibbonExpand
-        Me.hbtnSlot5.UniqueName = "896D7C2671D34ABCAE93091E44AF04D8"
-        Me.hbtnSlot5.Visible = False
+        Me.hbtnExport.Type = ComponentFactory.Krypton.Toolkit.PaletteButtonSpecStyle.RibbonExpand
+        Me.hbtnExport.UniqueName = "896D7C2671D34ABCAE93091E44AF04D8"
+        Me.hbtnExport.Visible = False
         '
         'btnPovolit
         '
@@ -1739,10 +1739,10 @@ Partial Class Form1
         CType(Me.KryptonHeaderGroup3, System.ComponentModel.ISupportInitialize).EndInit()
         Me.KryptonHeaderGroup3.ResumeLayout(False)
         Me.FlowLayoutPanel3.ResumeLayout(False)
-        Me.bgSlot5.Panel.ResumeLayout(False)
-        Me.bgSlot5.Panel.PerformLayout()
-        CType(Me.bgSlot5, System.ComponentModel.ISupportInitialize).EndInit()
-        Me.bgSlot5.ResumeLayout(False)
+        Me.bgInformaceOPoložce.Panel.ResumeLayout(False)
+        Me.bgInformaceOPoložce.Panel.PerformLayout()
+        CType(Me.bgInformaceOPoložce, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.bgInformaceOPoložce.ResumeLayout(False)
         CType(Me.pbExist, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.pbUmístění, System.ComponentModel.ISupportInitialize).EndInit()
         Me.panOdloženo.Panel.ResumeLayout(False)

@@ -52,7 +52,7 @@ Partial Public Class Form1
             End If
 
             ' Called with Nothing arguments, so that handler must not use sender or e.
-            If ini.ReadBoolean("General", "Send", True) Then Me.hbtnSlot5_Click(Nothing, Nothing)
+            If ini.ReadBoolean("General", "Send", True) Then Me.hbtnExport_Click(Nothing, Nothing)
         End If
     End Sub
 
@@ -61,7 +61,7 @@ Partial Public Class Form1
     ''' through the server in set.ini. FormClosing calls it with Nothing arguments, and a failure is
     ''' swallowed so the window still closes.
     ''' </summary>
-    Private Sub hbtnSlot5_Click(sender As Object, e As EventArgs) Handles hbtnSlot5.Click
+    Private Sub hbtnExport_Click(sender As Object, e As EventArgs) Handles hbtnExport.Click
         Try
             IO.File.Delete(My.Application.Info.DirectoryPath & "\Export.ini")
             Dim lists As ListBox() = {lbSeznam, lbBlocked, lbDelayed}

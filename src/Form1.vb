@@ -23,7 +23,7 @@ Partial Public Class Form1
     Friend WithEvents Panel48 As System.Windows.Forms.Panel
     Friend WithEvents Panel49 As System.Windows.Forms.Panel
     Friend WithEvents ButtonSpecHeaderGroup3 As ComponentFactory.Krypton.Toolkit.ButtonSpecHeaderGroup
-    Friend WithEvents hbtnSlot5 As ComponentFactory.Krypton.Toolkit.ButtonSpecHeaderGroup
+    Friend WithEvents hbtnExport As ComponentFactory.Krypton.Toolkit.ButtonSpecHeaderGroup
     Friend WithEvents KryptonGroup1 As ComponentFactory.Krypton.Toolkit.KryptonGroup
     Friend WithEvents lblNázev As ComponentFactory.Krypton.Toolkit.KryptonLabel
     Friend WithEvents lblClearPath As ComponentFactory.Krypton.Toolkit.KryptonLabel
