@@ -372,7 +372,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub KryptonButton2_Click_2(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmiOProgramu.Click
+    Private Sub cmiOProgramu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmiOProgramu.Click
         InternCommand = "O programu"
         myGoldMenuButton.Checked = CType(2, ComponentFactory.Krypton.Toolkit.ButtonCheckState)
         ProgramForm.ShowDialog()

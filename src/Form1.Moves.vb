@@ -37,7 +37,7 @@ Partial Public Class Form1
     ''' Moves a blocked entry back to where it starts from. Each source has a parked twin: the Run-
     ''' registry key, or a sibling folder named like the startup folder with "-" appended.
     ''' </summary>
-    Private Sub KryptonButton1_Click_1(sender As Object, e As EventArgs) Handles btnPovolit.Click
+    Private Sub btnPovolit_Click(sender As Object, e As EventArgs) Handles btnPovolit.Click
         Dim mv As Boolean = True
 
         ' The origin comes from the blocked list, so it must match where the entry was parked. RA
@@ -110,7 +110,7 @@ Partial Public Class Form1
         Call Sestavení()
     End Sub
 
-    Private Sub KryptonButton2_Click_1(sender As Object, e As EventArgs) Handles btnBlokovat.Click
+    Private Sub btnBlokovat_Click(sender As Object, e As EventArgs) Handles btnBlokovat.Click
         ' Blocking the starter goes ahead, but with a warning, because the starter is the entry
         ' registered to launch the delayed items.
         If lblNázev.Text = "Gold! StartupControl Starter" Then
@@ -319,7 +319,7 @@ Partial Public Class Form1
         Call lblNázevPoložky_TextChanged(Nothing, Nothing)
     End Sub
 
-    Private Sub KryptonTrackBar1_ValueChanged(sender As Object, e As EventArgs) Handles tbOpoždění.ValueChanged
+    Private Sub tbOpoždění_ValueChanged(sender As Object, e As EventArgs) Handles tbOpoždění.ValueChanged
         ' Example: a value of 15 shows "15 sec".
         lblOpoždění.Text = tbOpoždění.Value & " sec"
     End Sub
