@@ -38,7 +38,7 @@ Partial Class Starter
         Me.KryptonLabel1 = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
         Me.KryptonGroup1 = New ComponentFactory.Krypton.Toolkit.KryptonGroup()
         Me.KryptonLabel3 = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
-        Me.gbSpouší = New ComponentFactory.Krypton.Toolkit.KryptonGroup()
+        Me.gbSpouští = New ComponentFactory.Krypton.Toolkit.KryptonGroup()
         Me.lblNázev = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
         Me.ListBox1 = New System.Windows.Forms.ListBox()
         Me.lbDelay = New System.Windows.Forms.ListBox()
@@ -47,9 +47,9 @@ Partial Class Starter
         Me.myGoldKontextMenu = New ComponentFactory.Krypton.Toolkit.KryptonContextMenu()
         Me.KryptonContextMenuHeading2 = New ComponentFactory.Krypton.Toolkit.KryptonContextMenuHeading()
         Me.KryptonContextMenuItems4 = New ComponentFactory.Krypton.Toolkit.KryptonContextMenuItems()
-        Me.cmiRozšířeníNaPlochu = New ComponentFactory.Krypton.Toolkit.KryptonContextMenuItem()
-        Me.cmiZvýrazněníUpomínek = New ComponentFactory.Krypton.Toolkit.KryptonContextMenuItem()
-        Me.cmiSvátky = New ComponentFactory.Krypton.Toolkit.KryptonContextMenuItem()
+        Me.cmiSpustitHlavníProgram = New ComponentFactory.Krypton.Toolkit.KryptonContextMenuItem()
+        Me.cmiPřerušitSpouštění = New ComponentFactory.Krypton.Toolkit.KryptonContextMenuItem()
+        Me.cmiZavřít = New ComponentFactory.Krypton.Toolkit.KryptonContextMenuItem()
         Me.ButtonSpecAny2 = New ComponentFactory.Krypton.Toolkit.ButtonSpecAny()
         CType(Me.KryptonPanel1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.KryptonPanel1.SuspendLayout()
@@ -71,8 +71,8 @@ Partial Class Starter
         CType(Me.KryptonGroup1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.KryptonGroup1.Panel.SuspendLayout()
         Me.KryptonGroup1.SuspendLayout()
-        CType(Me.gbSpouší, System.ComponentModel.ISupportInitialize).BeginInit()
-        Me.gbSpouší.SuspendLayout()
+        CType(Me.gbSpouští, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.gbSpouští.SuspendLayout()
         Me.SuspendLayout()
         '
         'KryptonPanel1
@@ -209,7 +209,7 @@ Partial Class Starter
         'KryptonGroup1.Panel
         '
         Me.KryptonGroup1.Panel.Controls.Add(Me.KryptonLabel3)
-        Me.KryptonGroup1.Panel.Controls.Add(Me.gbSpouší)
+        Me.KryptonGroup1.Panel.Controls.Add(Me.gbSpouští)
         Me.KryptonGroup1.Panel.Controls.Add(Me.lblNázev)
         Me.KryptonGroup1.Size = New System.Drawing.Size(267, 68)
         Me.KryptonGroup1.TabIndex = 8
@@ -222,14 +222,14 @@ Partial Class Starter
         Me.KryptonLabel3.TabIndex = 9
         Me.KryptonLabel3.Values.Text = "Naposledy spuštěný"
         '
-        'gbSpouší
+        'gbSpouští
         '
-        Me.gbSpouší.Location = New System.Drawing.Point(3, 3)
-        Me.gbSpouší.Name = "gbSpouší"
-        Me.gbSpouší.Size = New System.Drawing.Size(60, 60)
-        Me.gbSpouší.StateCommon.Back.Image = My.Resources.Resources.point_header
-        Me.gbSpouší.StateCommon.Back.ImageStyle = ComponentFactory.Krypton.Toolkit.PaletteImageStyle.CenterMiddle
-        Me.gbSpouší.TabIndex = 1
+        Me.gbSpouští.Location = New System.Drawing.Point(3, 3)
+        Me.gbSpouští.Name = "gbSpouští"
+        Me.gbSpouští.Size = New System.Drawing.Size(60, 60)
+        Me.gbSpouští.StateCommon.Back.Image = My.Resources.Resources.point_header
+        Me.gbSpouští.StateCommon.Back.ImageStyle = ComponentFactory.Krypton.Toolkit.PaletteImageStyle.CenterMiddle
+        Me.gbSpouští.TabIndex = 1
         '
         'lblNázev
         '
@@ -285,19 +285,19 @@ Partial Class Starter
         '
         'KryptonContextMenuItems4
         '
-        Me.KryptonContextMenuItems4.Items.AddRange(New ComponentFactory.Krypton.Toolkit.KryptonContextMenuItemBase() {Me.cmiRozšířeníNaPlochu, Me.cmiZvýrazněníUpomínek, Me.cmiSvátky})
+        Me.KryptonContextMenuItems4.Items.AddRange(New ComponentFactory.Krypton.Toolkit.KryptonContextMenuItemBase() {Me.cmiSpustitHlavníProgram, Me.cmiPřerušitSpouštění, Me.cmiZavřít})
         '
-        'cmiRozšířeníNaPlochu
+        'cmiSpustitHlavníProgram
         '
-        Me.cmiRozšířeníNaPlochu.Text = "Spustit hlavní program"
+        Me.cmiSpustitHlavníProgram.Text = "Spustit hlavní program"
         '
-        'cmiZvýrazněníUpomínek
+        'cmiPřerušitSpouštění
         '
-        Me.cmiZvýrazněníUpomínek.Text = "Přerušit spouštění"
+        Me.cmiPřerušitSpouštění.Text = "Přerušit spouštění"
         '
-        'cmiSvátky
+        'cmiZavřít
         '
-        Me.cmiSvátky.Text = "Zavřít"
+        Me.cmiZavřít.Text = "Zavřít"
         '
         'ButtonSpecAny2
         '
@@ -345,14 +345,14 @@ Partial Class Starter
         Me.KryptonGroup1.Panel.PerformLayout()
         CType(Me.KryptonGroup1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.KryptonGroup1.ResumeLayout(False)
-        CType(Me.gbSpouší, System.ComponentModel.ISupportInitialize).EndInit()
-        Me.gbSpouší.ResumeLayout(False)
+        CType(Me.gbSpouští, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.gbSpouští.ResumeLayout(False)
         Me.ResumeLayout(False)
 
     End Sub
     Friend WithEvents KryptonPanel1 As ComponentFactory.Krypton.Toolkit.KryptonPanel
     Friend WithEvents lbDelay As System.Windows.Forms.ListBox
-    Friend WithEvents gbSpouší As ComponentFactory.Krypton.Toolkit.KryptonGroup
+    Friend WithEvents gbSpouští As ComponentFactory.Krypton.Toolkit.KryptonGroup
     Friend WithEvents ListBox1 As System.Windows.Forms.ListBox
     Friend WithEvents Timer1 As System.Windows.Forms.Timer
     Friend WithEvents lblSekunda As ComponentFactory.Krypton.Toolkit.KryptonLabel
@@ -374,7 +374,7 @@ Partial Class Starter
     Friend WithEvents myGoldKontextMenu As ComponentFactory.Krypton.Toolkit.KryptonContextMenu
     Friend WithEvents KryptonContextMenuHeading2 As ComponentFactory.Krypton.Toolkit.KryptonContextMenuHeading
     Friend WithEvents KryptonContextMenuItems4 As ComponentFactory.Krypton.Toolkit.KryptonContextMenuItems
-    Friend WithEvents cmiRozšířeníNaPlochu As ComponentFactory.Krypton.Toolkit.KryptonContextMenuItem
-    Friend WithEvents cmiZvýrazněníUpomínek As ComponentFactory.Krypton.Toolkit.KryptonContextMenuItem
-    Friend WithEvents cmiSvátky As ComponentFactory.Krypton.Toolkit.KryptonContextMenuItem
+    Friend WithEvents cmiSpustitHlavníProgram As ComponentFactory.Krypton.Toolkit.KryptonContextMenuItem
+    Friend WithEvents cmiPřerušitSpouštění As ComponentFactory.Krypton.Toolkit.KryptonContextMenuItem
+    Friend WithEvents cmiZavřít As ComponentFactory.Krypton.Toolkit.KryptonContextMenuItem
 End Class

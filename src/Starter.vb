@@ -7,27 +7,27 @@ Public Class Starter
     Private ikona As Image
 
     Private Sub Starter_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim Calib As String
-        Calib = ini.ReadString("General", "GrStyle", "2010 Blue")
-        If Calib = "2007 Blue" Then
+        Dim styl As String
+        styl = ini.ReadString("General", "GrStyle", "2010 Blue")
+        If styl = "2007 Blue" Then
             Form1.KryptonPalette1.BasePaletteMode = ComponentFactory.Krypton.Toolkit.PaletteMode.Office2007Blue
-        ElseIf Calib = "2007 Silver" Then
+        ElseIf styl = "2007 Silver" Then
             Form1.KryptonPalette1.BasePaletteMode = ComponentFactory.Krypton.Toolkit.PaletteMode.Office2007Silver
-        ElseIf Calib = "2007 Black" Then
+        ElseIf styl = "2007 Black" Then
             Form1.KryptonPalette1.BasePaletteMode = ComponentFactory.Krypton.Toolkit.PaletteMode.Office2007Black
-        ElseIf Calib = "2010 Blue" Then
+        ElseIf styl = "2010 Blue" Then
             Form1.KryptonPalette1.BasePaletteMode = ComponentFactory.Krypton.Toolkit.PaletteMode.Office2010Blue
-        ElseIf Calib = "2010 Silver" Then
+        ElseIf styl = "2010 Silver" Then
             Form1.KryptonPalette1.BasePaletteMode = ComponentFactory.Krypton.Toolkit.PaletteMode.Office2010Silver
-        ElseIf Calib = "2010 Black" Then
+        ElseIf styl = "2010 Black" Then
             Form1.KryptonPalette1.BasePaletteMode = ComponentFactory.Krypton.Toolkit.PaletteMode.Office2010Black
 
-        ElseIf Calib = "2003 Office" Then
+        ElseIf styl = "2003 Office" Then
             Form1.KryptonPalette1.BasePaletteMode = ComponentFactory.Krypton.Toolkit.PaletteMode.ProfessionalSystem
 
-        ElseIf Calib = "SparkleBlue" Then
+        ElseIf styl = "SparkleBlue" Then
             Form1.KryptonPalette1.BasePaletteMode = ComponentFactory.Krypton.Toolkit.PaletteMode.SparkleBlue
-        ElseIf Calib = "System" Then
+        ElseIf styl = "System" Then
             Form1.KryptonPalette1.BasePaletteMode = ComponentFactory.Krypton.Toolkit.PaletteMode.Global
         End If
         ' Anchors the window to the bottom-right corner of the primary screen's working area.
@@ -131,9 +131,9 @@ Public Class Starter
         ' shown. The same happens past the end of the list below.
         Try
             iconimage(iniSaveD.ReadString(ListBox1.Items.Item(lastStart).ToString.Remove(0, 4), "CP", ""), 45, 45)
-            gbSpouší.StateCommon.Back.Image = ikona
+            gbSpouští.StateCommon.Back.Image = ikona
         Catch ex As Exception
-            gbSpouší.StateCommon.Back.Image = My.Resources.point_header
+            gbSpouští.StateCommon.Back.Image = My.Resources.point_header
         End Try
 
         Try
@@ -184,18 +184,18 @@ Public Class Starter
 
     End Sub
 
-    Private Sub cmiSvátky_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmiSvátky.Click
+    Private Sub cmiZavřít_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmiZavřít.Click
         Me.Close()
     End Sub
 
-    Private Sub cmiZvýrazněníUpomínek_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmiZvýrazněníUpomínek.Click
+    Private Sub cmiPřerušitSpouštění_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmiPřerušitSpouštění.Click
         ' Stopping the timer also stops the automatic close, so the window stays until it is
         ' closed from the menu or button.
         Timer1.Enabled = False
         lblChyba.Text = "Spouštění přerušeno"
     End Sub
 
-    Private Sub cmiRozšířeníNaPlochu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmiRozšířeníNaPlochu.Click
+    Private Sub cmiSpustitHlavníProgram_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmiSpustitHlavníProgram.Click
         Try
 
             ' Path.Combine joins with the folder separator of the system; under Mono a "\" joined here
