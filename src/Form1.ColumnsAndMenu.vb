@@ -4,7 +4,7 @@ Imports ComponentFactory.Krypton.Toolkit
 Partial Public Class Form1
     Inherits KryptonForm
 
-    Sub rbbshowDelayed()
+    Sub ShowDelayed()
         If lbDelayed.Items(0) = "" Then
         Else
             ItemDelayed = 0
@@ -464,16 +464,16 @@ Partial Public Class Form1
         Next
     End Sub
 
-    Sub rbbshow()
+    Sub ShowAllowed()
         ShowColumn(lbSeznam, 0, ItemAllowed)
     End Sub
 
-    Sub rbbshowBlocked()
+    Sub ShowBlocked()
         ShowColumn(lbBlocked, 25, ItemBlocked)
     End Sub
 
     ''' <summary>
-    ''' What rbbshowDelayed does for its column: a PanReminder for each entry of the list, at most 25,
+    ''' What ShowDelayed does for its column: a PanReminder for each entry of the list, at most 25,
     ''' each made while item holds the entry's index.
     ''' </summary>
     Private Sub ShowColumn(list As ListBox, firstSlot As Integer, ByRef item As Integer)
@@ -489,7 +489,7 @@ Partial Public Class Form1
     ''' The target path that a Windows shortcut (.lnk) names: the local base path in its LinkInfo.
     ''' A file that is no shortcut, or names no local path, throws.
     ''' </summary>
-    Function getShorcutPath(ByVal path As String) As String
+    Function getShortcutPath(ByVal path As String) As String
         Dim data As Byte() = IO.File.ReadAllBytes(path)
         If data.Length < &H4C OrElse BitConverter.ToInt32(data, 0) <> &H4C Then Throw New IO.InvalidDataException("Soubor není zástupce: " & path)
         Dim flags As Integer = BitConverter.ToInt32(data, &H14)

@@ -54,7 +54,7 @@ Partial Public Class Form1
                 Dim path As String = ""
                 ' A file that isn't a readable shortcut is still listed, just with an empty path.
                 Try
-                    path = getShorcutPath(hodnota + "\" + nazev)
+                    path = getShortcutPath(hodnota + "\" + nazev)
                 Catch ex As Exception
 
                 End Try
@@ -73,7 +73,7 @@ Partial Public Class Form1
                 iniItems.Write(My.Computer.FileSystem.GetFileInfo(My.Computer.FileSystem.GetFiles(hodnota)(a - 1)).Name, "from", "FC")
                 Dim path As String = ""
                 Try
-                    path = getShorcutPath(Environment.GetFolderPath(Environment.SpecialFolder.Startup) + "\" + nazev)
+                    path = getShortcutPath(Environment.GetFolderPath(Environment.SpecialFolder.Startup) + "\" + nazev)
                 Catch ex As Exception
 
                 End Try
@@ -84,16 +84,16 @@ Partial Public Class Form1
 
         End Try
 
-        ' av2 only holds the value names while they are read; it is never placed on the form.
-        Dim av2 As New ListBox
+        ' názvyHodnot only holds the value names while they are read; it is never placed on the form.
+        Dim názvyHodnot As New ListBox
         ' This read has no Try, unlike the folder blocks, so a failure opening the key leaves the
         ' method before any list is filled.
-        av2.Items.AddRange((My.Computer.Registry.LocalMachine.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run")).GetValueNames())
+        názvyHodnot.Items.AddRange((My.Computer.Registry.LocalMachine.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run")).GetValueNames())
 
-        For a As Integer = 0 To av2.Items.Count - 1
-            iniItems.Write(av2.Items(a), "from", "RA")
-            Dim cesta As String = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\Microsoft\Windows\CurrentVersion\Run", av2.Items(a), Nothing)
-            Dim pomoc As String = cesta
+        For a As Integer = 0 To názvyHodnot.Items.Count - 1
+            iniItems.Write(názvyHodnot.Items(a), "from", "RA")
+            Dim cesta As String = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\Microsoft\Windows\CurrentVersion\Run", názvyHodnot.Items(a), Nothing)
+            Dim plnáCesta As String = cesta
             ' Strips one leading quote. An empty or Nothing value throws here and is ignored, so
             ' the entry is still written.
             Try
@@ -103,8 +103,8 @@ Partial Public Class Form1
             Catch ex As Exception
 
             End Try
-            Dim pomoc3 As Boolean
-            pomoc3 = False
+            Dim zaTečkou As Boolean
+            zaTečkou = False
             ' Cuts the command at the first quote, space or hyphen found after a dot in the last
             ' part of the path, scanning from index 1. For example, "C:\Program Files\App\app.exe"
             ' /min becomes C:\Program Files\App\app.exe. The space in "Program Files" comes before
@@ -114,11 +114,11 @@ Partial Public Class Form1
                 ' The loop has no exit of its own. It ends when y passes the end of the shortened
                 ' string and the indexer throws into the empty Catch.
                 For y As Integer = 1 To Integer.MaxValue
-                    If cesta(y) = "\" Or cesta(y) = "/" Then pomoc3 = False
+                    If cesta(y) = "\" Or cesta(y) = "/" Then zaTečkou = False
                     If cesta(y) = "." Then
-                        pomoc3 = True
+                        zaTečkou = True
                     End If
-                    If (pomoc3 = True) Then
+                    If (zaTečkou = True) Then
                         If (cesta(y) = ControlChars.Quote Or cesta(y) = " " Or cesta(y) = "-") Then
                             cesta = cesta.Remove(y, cesta.Length - y)
                         End If
@@ -127,21 +127,21 @@ Partial Public Class Form1
             Catch
 
             End Try
-            iniItems.Write(av2.Items(a), "path", cesta)
+            iniItems.Write(názvyHodnot.Items(a), "path", cesta)
             ' FullPath keeps the registry value unchanged, with its quotes and arguments. It is
             ' written inside quotes of its own, which reading takes away, so a value that starts
             ' and ends with a quote keeps them.
-            iniItems.Write(av2.Items(a), "FullPath", """" & pomoc & """")
+            iniItems.Write(názvyHodnot.Items(a), "FullPath", """" & plnáCesta & """")
 
         Next
 
-        av2.Items.Clear()
-        av2.Items.AddRange((My.Computer.Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run").GetValueNames()))
+        názvyHodnot.Items.Clear()
+        názvyHodnot.Items.AddRange((My.Computer.Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run").GetValueNames()))
 
-        For a As Integer = 0 To av2.Items.Count - 1
-            iniItems.Write(av2.Items(a), "from", "RC")
-            Dim cesta As String = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Run", av2.Items(a), Nothing)
-            Dim pomoc As String = cesta
+        For a As Integer = 0 To názvyHodnot.Items.Count - 1
+            iniItems.Write(názvyHodnot.Items(a), "from", "RC")
+            Dim cesta As String = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Run", názvyHodnot.Items(a), Nothing)
+            Dim plnáCesta As String = cesta
             Try
                 If (cesta(0) = ControlChars.Quote) Then
                     cesta = cesta.Remove(0, 1)
@@ -149,15 +149,15 @@ Partial Public Class Form1
             Catch ex As Exception
 
             End Try
-            Dim pomoc3 As Boolean
-            pomoc3 = False
+            Dim zaTečkou As Boolean
+            zaTečkou = False
             Try
                 For y As Integer = 1 To Integer.MaxValue
-                    If cesta(y) = "\" Or cesta(y) = "/" Then pomoc3 = False
+                    If cesta(y) = "\" Or cesta(y) = "/" Then zaTečkou = False
                     If cesta(y) = "." Then
-                        pomoc3 = True
+                        zaTečkou = True
                     End If
-                    If (pomoc3 = True) Then
+                    If (zaTečkou = True) Then
                         If (cesta(y) = ControlChars.Quote Or cesta(y) = " " Or cesta(y) = "-") Then
                             cesta = cesta.Remove(y, cesta.Length - y)
                         End If
@@ -166,31 +166,31 @@ Partial Public Class Form1
             Catch
 
             End Try
-            iniItems.Write(av2.Items(a), "path", cesta)
-            iniItems.Write(av2.Items(a), "FullPath", """" & pomoc & """")
+            iniItems.Write(názvyHodnot.Items(a), "path", cesta)
+            iniItems.Write(názvyHodnot.Items(a), "FullPath", """" & plnáCesta & """")
         Next
 
         Try
-            av2.Items.Clear()
-            av2.Items.AddRange((My.Computer.Registry.LocalMachine.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run-").GetValueNames()))
-            For a As Integer = 0 To av2.Items.Count - 1
-                iniBlocked.Write(av2.Items(a), "from", "RA")
-                Dim cesta As String = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\Microsoft\Windows\CurrentVersion\Run-", av2.Items(a), Nothing)
-                Dim pomoc As String = cesta
+            názvyHodnot.Items.Clear()
+            názvyHodnot.Items.AddRange((My.Computer.Registry.LocalMachine.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run-").GetValueNames()))
+            For a As Integer = 0 To názvyHodnot.Items.Count - 1
+                iniBlocked.Write(názvyHodnot.Items(a), "from", "RA")
+                Dim cesta As String = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\Microsoft\Windows\CurrentVersion\Run-", názvyHodnot.Items(a), Nothing)
+                Dim plnáCesta As String = cesta
                 ' An empty or Nothing value has no first character to check and is listed with an
                 ' empty path, as in the Run keys.
                 If (cesta <> "" AndAlso cesta(0) = ControlChars.Quote) Then
                     cesta = cesta.Remove(0, 1)
                 End If
-                Dim pomoc3 As Boolean
-                pomoc3 = False
+                Dim zaTečkou As Boolean
+                zaTečkou = False
                 Try
                     For y As Integer = 1 To Integer.MaxValue
-                        If cesta(y) = "\" Or cesta(y) = "/" Then pomoc3 = False
+                        If cesta(y) = "\" Or cesta(y) = "/" Then zaTečkou = False
                         If cesta(y) = "." Then
-                            pomoc3 = True
+                            zaTečkou = True
                         End If
-                        If (pomoc3 = True) Then
+                        If (zaTečkou = True) Then
                             If (cesta(y) = ControlChars.Quote Or cesta(y) = " " Or cesta(y) = "-") Then
                                 cesta = cesta.Remove(y, cesta.Length - y)
                             End If
@@ -199,33 +199,33 @@ Partial Public Class Form1
                 Catch
 
                 End Try
-                iniBlocked.Write(av2.Items(a), "path", cesta)
-                iniBlocked.Write(av2.Items(a), "FullPath", """" & pomoc & """")
+                iniBlocked.Write(názvyHodnot.Items(a), "path", cesta)
+                iniBlocked.Write(názvyHodnot.Items(a), "FullPath", """" & plnáCesta & """")
             Next
         Catch ex As Exception
 
         End Try
 
         Try
-            av2.Items.Clear()
-            av2.Items.AddRange((My.Computer.Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run-").GetValueNames()))
+            názvyHodnot.Items.Clear()
+            názvyHodnot.Items.AddRange((My.Computer.Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run-").GetValueNames()))
 
-            For a As Integer = 0 To av2.Items.Count - 1
-                iniBlocked.Write(av2.Items(a), "from", "RC")
-                Dim cesta As String = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Run-", av2.Items(a), Nothing)
-                Dim pomoc As String = cesta
+            For a As Integer = 0 To názvyHodnot.Items.Count - 1
+                iniBlocked.Write(názvyHodnot.Items(a), "from", "RC")
+                Dim cesta As String = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Run-", názvyHodnot.Items(a), Nothing)
+                Dim plnáCesta As String = cesta
                 If (cesta <> "" AndAlso cesta(0) = ControlChars.Quote) Then
                     cesta = cesta.Remove(0, 1)
                 End If
-                Dim pomoc3 As Boolean
-                pomoc3 = False
+                Dim zaTečkou As Boolean
+                zaTečkou = False
                 Try
                     For y As Integer = 1 To Integer.MaxValue
-                        If cesta(y) = "\" Or cesta(y) = "/" Then pomoc3 = False
+                        If cesta(y) = "\" Or cesta(y) = "/" Then zaTečkou = False
                         If cesta(y) = "." Then
-                            pomoc3 = True
+                            zaTečkou = True
                         End If
-                        If (pomoc3 = True) Then
+                        If (zaTečkou = True) Then
                             If (cesta(y) = ControlChars.Quote Or cesta(y) = " " Or cesta(y) = "-") Then
                                 cesta = cesta.Remove(y, cesta.Length - y)
                             End If
@@ -234,8 +234,8 @@ Partial Public Class Form1
                 Catch
 
                 End Try
-                iniBlocked.Write(av2.Items(a), "path", cesta)
-                iniBlocked.Write(av2.Items(a), "FullPath", """" & pomoc & """")
+                iniBlocked.Write(názvyHodnot.Items(a), "path", cesta)
+                iniBlocked.Write(názvyHodnot.Items(a), "FullPath", """" & plnáCesta & """")
             Next
         Catch ex As Exception
 
@@ -252,7 +252,7 @@ Partial Public Class Form1
                 Dim nazev As String = My.Computer.FileSystem.GetFileInfo(My.Computer.FileSystem.GetFiles(hodnota)(a - 1)).Name
                 Dim path As String = ""
                 Try
-                    path = getShorcutPath(hodnota + "\" + nazev)
+                    path = getShortcutPath(hodnota + "\" + nazev)
                 Catch ex As Exception
 
                 End Try
@@ -273,7 +273,7 @@ Partial Public Class Form1
                 Try
                     ' The folder is rebuilt here rather than taken from hodnota, so its "-\"
                     ' suffix has to stay in step with the folder read above.
-                    path = getShorcutPath(Environment.GetFolderPath(Environment.SpecialFolder.Startup) + "-\" + nazev)
+                    path = getShortcutPath(Environment.GetFolderPath(Environment.SpecialFolder.Startup) + "-\" + nazev)
                 Catch ex As Exception
 
                 End Try
@@ -284,25 +284,25 @@ Partial Public Class Form1
 
         End Try
         Try
-            av2.Items.Clear()
-            av2.Items.AddRange((My.Computer.Registry.LocalMachine.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\RunD").GetValueNames()))
-            For a As Integer = 0 To av2.Items.Count - 1
+            názvyHodnot.Items.Clear()
+            názvyHodnot.Items.AddRange((My.Computer.Registry.LocalMachine.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\RunD").GetValueNames()))
+            For a As Integer = 0 To názvyHodnot.Items.Count - 1
 
-                iniDelayed.Write(av2.Items(a), "from", "RA")
-                Dim cesta As String = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\Microsoft\Windows\CurrentVersion\RunD", av2.Items(a), Nothing)
-                Dim pomoc As String = cesta
+                iniDelayed.Write(názvyHodnot.Items(a), "from", "RA")
+                Dim cesta As String = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\Microsoft\Windows\CurrentVersion\RunD", názvyHodnot.Items(a), Nothing)
+                Dim plnáCesta As String = cesta
                 If (cesta <> "" AndAlso cesta(0) = ControlChars.Quote) Then
                     cesta = cesta.Remove(0, 1)
                 End If
-                Dim pomoc3 As Boolean
-                pomoc3 = False
+                Dim zaTečkou As Boolean
+                zaTečkou = False
                 Try
                     For y As Integer = 1 To Integer.MaxValue
-                        If cesta(y) = "\" Or cesta(y) = "/" Then pomoc3 = False
+                        If cesta(y) = "\" Or cesta(y) = "/" Then zaTečkou = False
                         If cesta(y) = "." Then
-                            pomoc3 = True
+                            zaTečkou = True
                         End If
-                        If (pomoc3 = True) Then
+                        If (zaTečkou = True) Then
                             If (cesta(y) = ControlChars.Quote Or cesta(y) = " " Or cesta(y) = "-") Then
                                 cesta = cesta.Remove(y, cesta.Length - y)
                             End If
@@ -311,32 +311,32 @@ Partial Public Class Form1
                 Catch
 
                 End Try
-                iniDelayed.Write(av2.Items(a), "path", cesta)
-                iniDelayed.Write(av2.Items(a), "FullPath", """" & pomoc & """")
+                iniDelayed.Write(názvyHodnot.Items(a), "path", cesta)
+                iniDelayed.Write(názvyHodnot.Items(a), "FullPath", """" & plnáCesta & """")
             Next
         Catch ex As Exception
 
         End Try
 
         Try
-            av2.Items.Clear()
-            av2.Items.AddRange((My.Computer.Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\RunD").GetValueNames()))
-            For a As Integer = 0 To av2.Items.Count - 1
-                iniDelayed.Write(av2.Items(a), "from", "RC")
-                Dim cesta As String = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\RunD", av2.Items(a), Nothing)
-                Dim pomoc As String = cesta
+            názvyHodnot.Items.Clear()
+            názvyHodnot.Items.AddRange((My.Computer.Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\RunD").GetValueNames()))
+            For a As Integer = 0 To názvyHodnot.Items.Count - 1
+                iniDelayed.Write(názvyHodnot.Items(a), "from", "RC")
+                Dim cesta As String = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\RunD", názvyHodnot.Items(a), Nothing)
+                Dim plnáCesta As String = cesta
                 If (cesta <> "" AndAlso cesta(0) = ControlChars.Quote) Then
                     cesta = cesta.Remove(0, 1)
                 End If
-                Dim pomoc3 As Boolean
-                pomoc3 = False
+                Dim zaTečkou As Boolean
+                zaTečkou = False
                 Try
                     For y As Integer = 1 To Integer.MaxValue
-                        If cesta(y) = "\" Or cesta(y) = "/" Then pomoc3 = False
+                        If cesta(y) = "\" Or cesta(y) = "/" Then zaTečkou = False
                         If cesta(y) = "." Then
-                            pomoc3 = True
+                            zaTečkou = True
                         End If
-                        If (pomoc3 = True) Then
+                        If (zaTečkou = True) Then
                             If (cesta(y) = ControlChars.Quote Or cesta(y) = " " Or cesta(y) = "-") Then
                                 cesta = cesta.Remove(y, cesta.Length - y)
                             End If
@@ -345,8 +345,8 @@ Partial Public Class Form1
                 Catch
 
                 End Try
-                iniDelayed.Write(av2.Items(a), "path", cesta)
-                iniDelayed.Write(av2.Items(a), "FullPath", """" & pomoc & """")
+                iniDelayed.Write(názvyHodnot.Items(a), "path", cesta)
+                iniDelayed.Write(názvyHodnot.Items(a), "FullPath", """" & plnáCesta & """")
             Next
         Catch ex As Exception
 
@@ -362,7 +362,7 @@ Partial Public Class Form1
                 Dim nazev As String = My.Computer.FileSystem.GetFileInfo(My.Computer.FileSystem.GetFiles(hodnota)(a - 1)).Name
                 Dim path As String = ""
                 Try
-                    path = getShorcutPath(hodnota + "\" + nazev)
+                    path = getShortcutPath(hodnota + "\" + nazev)
                 Catch ex As Exception
 
                 End Try
@@ -383,7 +383,7 @@ Partial Public Class Form1
                 Try
                     ' As with the blocked folder, this rebuilt path must keep the same "D" suffix
                     ' as the folder enumerated above.
-                    path = getShorcutPath(Environment.GetFolderPath(Environment.SpecialFolder.Startup) & "D\" + nazev)
+                    path = getShortcutPath(Environment.GetFolderPath(Environment.SpecialFolder.Startup) & "D\" + nazev)
                 Catch ex As Exception
 
                 End Try
@@ -419,11 +419,11 @@ Partial Public Class Form1
         ClearPanels()
         Refresh()
         Zdroj = "Allowed"
-        rbbshow()
+        ShowAllowed()
         Zdroj = "Delayed"
-        rbbshowDelayed()
+        ShowDelayed()
         Zdroj = "Blocked"
-        rbbshowBlocked()
+        ShowBlocked()
         ' Past 24 entries the matching label is shown. Nothing here hides it again, so it stays
         ' visible after a rebuild that drops below 24.
         If (lbSeznam.Items.Count > 24) Then

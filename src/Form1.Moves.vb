@@ -66,9 +66,9 @@ Partial Public Class Form1
                     KryptonMessageBox.Show("Chyba: " & ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End Try
             Case "FA"
-                Dim ttt As String = CType(My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Microsoft\Windows\CurrentVersion\Explorer\Shell Folders", "Common Startup", "nothing"), String)
+                Dim složka As String = CType(My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Microsoft\Windows\CurrentVersion\Explorer\Shell Folders", "Common Startup", "nothing"), String)
                 Try
-                    My.Computer.FileSystem.GetFiles(ttt)
+                    My.Computer.FileSystem.GetFiles(složka)
                 Catch ex As Exception
                     mv = False
                 End Try
@@ -77,21 +77,21 @@ Partial Public Class Form1
                     ' "...\Startup-\x.lnk" to "...\Startup\x.lnk". Overwrite is False, so a file
                     ' of the same name already at the target makes the move throw instead of being
                     ' replaced.
-                    My.Computer.FileSystem.MoveFile(ttt & "-\" & lblNázev.Text, ttt & "\" & lblNázev.Text, False)
+                    My.Computer.FileSystem.MoveFile(složka & "-\" & lblNázev.Text, složka & "\" & lblNázev.Text, False)
 
                 Catch ex As Exception
                     mv = False
                     KryptonMessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End Try
             Case "FC"
-                Dim ttt As String = System.Environment.GetFolderPath(Environment.SpecialFolder.Startup)
+                Dim složka As String = System.Environment.GetFolderPath(Environment.SpecialFolder.Startup)
                 Try
-                    My.Computer.FileSystem.GetFiles(ttt)
+                    My.Computer.FileSystem.GetFiles(složka)
                 Catch ex As Exception
 
                 End Try
                 Try
-                    My.Computer.FileSystem.MoveFile(ttt & "-\" & lblNázev.Text, ttt & "\" & lblNázev.Text, False)
+                    My.Computer.FileSystem.MoveFile(složka & "-\" & lblNázev.Text, složka & "\" & lblNázev.Text, False)
                 Catch ex As Exception
                     mv = False
                     KryptonMessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -117,9 +117,8 @@ Partial Public Class Form1
             KryptonMessageBox.Show("Zakázáním této položky nebudou při startu počítače spouštěny odložené položky", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Warning)
         End If
         ' Blocking reads the origin from the allowed list, the reverse of the allow path.
-        Dim ttt As String = iniItems.ReadString(lblNázev.Text, "from", Nothing)
         Dim mv As Boolean = True
-        Select Case ttt
+        Select Case iniItems.ReadString(lblNázev.Text, "from", Nothing)
             Case "RA"
                 Try
                     ' This keeps the same order as allowing: copy into Run- first, then delete
@@ -139,31 +138,31 @@ Partial Public Class Form1
                     KryptonMessageBox.Show("Chyba: " & ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End Try
             Case "FA"
-                Dim ttt2 As String = CType(My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Microsoft\Windows\CurrentVersion\Explorer\Shell Folders", "Common Startup", "nothing"), String)
+                Dim složka As String = CType(My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Microsoft\Windows\CurrentVersion\Explorer\Shell Folders", "Common Startup", "nothing"), String)
                 Try
-                    My.Computer.FileSystem.GetFiles(ttt2)
+                    My.Computer.FileSystem.GetFiles(složka)
                 Catch ex As Exception
                     mv = False
                 End Try
                 Try
                     ' The parked folder may not exist yet. Creating a folder that already exists
                     ' does nothing.
-                    My.Computer.FileSystem.CreateDirectory(ttt2 & "-\")
-                    My.Computer.FileSystem.MoveFile(ttt2 & "\" & lblNázev.Text, ttt2 & "-\" & lblNázev.Text, False)
+                    My.Computer.FileSystem.CreateDirectory(složka & "-\")
+                    My.Computer.FileSystem.MoveFile(složka & "\" & lblNázev.Text, složka & "-\" & lblNázev.Text, False)
                 Catch ex As Exception
                     mv = False
                     KryptonMessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End Try
             Case "FC"
-                Dim ttt2 As String = System.Environment.GetFolderPath(Environment.SpecialFolder.Startup)
+                Dim složka As String = System.Environment.GetFolderPath(Environment.SpecialFolder.Startup)
                 Try
-                    My.Computer.FileSystem.GetFiles(ttt2)
+                    My.Computer.FileSystem.GetFiles(složka)
                 Catch ex As Exception
                     mv = False
                 End Try
                 Try
-                    My.Computer.FileSystem.CreateDirectory(ttt2 & "-\")
-                    My.Computer.FileSystem.MoveFile(ttt2 & "\" & lblNázev.Text, ttt2 & "-\" & lblNázev.Text, False)
+                    My.Computer.FileSystem.CreateDirectory(složka & "-\")
+                    My.Computer.FileSystem.MoveFile(složka & "\" & lblNázev.Text, složka & "-\" & lblNázev.Text, False)
                 Catch ex As Exception
                     mv = False
                     KryptonMessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -213,27 +212,27 @@ Partial Public Class Form1
                         KryptonMessageBox.Show("Chyba: " & ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
                     End Try
                 Case "FA"
-                    Dim ttt As String = CType(My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Microsoft\Windows\CurrentVersion\Explorer\Shell Folders", "Common Startup", "nothing"), String)
+                    Dim složka As String = CType(My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Microsoft\Windows\CurrentVersion\Explorer\Shell Folders", "Common Startup", "nothing"), String)
                     Try
-                        My.Computer.FileSystem.GetFiles(ttt)
+                        My.Computer.FileSystem.GetFiles(složka)
                     Catch ex As Exception
                         mv = False
                     End Try
                     Try
-                        My.Computer.FileSystem.MoveFile(ttt & "D\" & lblNázev.Text, ttt & "\" & lblNázev.Text, False)
+                        My.Computer.FileSystem.MoveFile(složka & "D\" & lblNázev.Text, složka & "\" & lblNázev.Text, False)
                     Catch ex As Exception
                         mv = False
                         KryptonMessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
                     End Try
                 Case "FC"
-                    Dim ttt As String = System.Environment.GetFolderPath(Environment.SpecialFolder.Startup)
+                    Dim složka As String = System.Environment.GetFolderPath(Environment.SpecialFolder.Startup)
                     Try
-                        My.Computer.FileSystem.GetFiles(ttt)
+                        My.Computer.FileSystem.GetFiles(složka)
                     Catch ex As Exception
 
                     End Try
                     Try
-                        My.Computer.FileSystem.MoveFile(ttt & "D\" & lblNázev.Text, ttt & "\" & lblNázev.Text, False)
+                        My.Computer.FileSystem.MoveFile(složka & "D\" & lblNázev.Text, složka & "\" & lblNázev.Text, False)
                     Catch ex As Exception
                         mv = False
                         KryptonMessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -277,31 +276,31 @@ Partial Public Class Form1
                         KryptonMessageBox.Show("Chyba: " & ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
                     End Try
                 Case "FA"
-                    Dim ttt As String = CType(My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Microsoft\Windows\CurrentVersion\Explorer\Shell Folders", "Common Startup", "nothing"), String)
+                    Dim složka As String = CType(My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Microsoft\Windows\CurrentVersion\Explorer\Shell Folders", "Common Startup", "nothing"), String)
                     Try
-                        My.Computer.FileSystem.GetFiles(ttt)
+                        My.Computer.FileSystem.GetFiles(složka)
                     Catch ex As Exception
                         mv = False
                     End Try
                     Try
                         ' Example: "...\Startup\x.lnk" goes to "...\StartupD\x.lnk". The D folder
                         ' is created on first use.
-                        My.Computer.FileSystem.CreateDirectory(ttt & "D\")
-                        My.Computer.FileSystem.MoveFile(ttt & "\" & lblNázev.Text, ttt & "D\" & lblNázev.Text, False)
+                        My.Computer.FileSystem.CreateDirectory(složka & "D\")
+                        My.Computer.FileSystem.MoveFile(složka & "\" & lblNázev.Text, složka & "D\" & lblNázev.Text, False)
                     Catch ex As Exception
                         mv = False
                         KryptonMessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
                     End Try
                 Case "FC"
-                    Dim ttt As String = System.Environment.GetFolderPath(Environment.SpecialFolder.Startup)
+                    Dim složka As String = System.Environment.GetFolderPath(Environment.SpecialFolder.Startup)
                     Try
-                        My.Computer.FileSystem.GetFiles(ttt)
+                        My.Computer.FileSystem.GetFiles(složka)
                     Catch ex As Exception
                         mv = False
                     End Try
                     Try
-                        My.Computer.FileSystem.CreateDirectory(ttt & "D\")
-                        My.Computer.FileSystem.MoveFile(ttt & "\" & lblNázev.Text, ttt & "D\" & lblNázev.Text, False)
+                        My.Computer.FileSystem.CreateDirectory(složka & "D\")
+                        My.Computer.FileSystem.MoveFile(složka & "\" & lblNázev.Text, složka & "D\" & lblNázev.Text, False)
                     Catch ex As Exception
                         mv = False
                         KryptonMessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
