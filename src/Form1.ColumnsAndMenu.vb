@@ -8,176 +8,151 @@ Partial Public Class Form1
         If lbDelayed.Items(0) = "" Then
         Else
             ItemDelayed = 0
-            Dim rem01 As New PanReminder
-            Panel50.Controls.Add(rem01)
+            Panel50.Controls.Add(New PanReminder)
             If lbDelayed.Items.Count = 1 Then
                 Exit Sub
             End If
             If specEfekty = "True" Then Me.Refresh()
             ItemDelayed = 1
-            Dim rem02 As New PanReminder
-            Panel51.Controls.Add(rem02)
+            Panel51.Controls.Add(New PanReminder)
             If lbDelayed.Items.Count = 2 Then
                 Exit Sub
             End If
             If specEfekty = "True" Then Me.Refresh()
             ItemDelayed = 2
-            Dim rem03 As New PanReminder
-            Panel52.Controls.Add(rem03)
+            Panel52.Controls.Add(New PanReminder)
             If lbDelayed.Items.Count = 3 Then
                 Exit Sub
             End If
             If specEfekty = "True" Then Me.Refresh()
             ItemDelayed = 3
-            Dim rem04 As New PanReminder
-            Panel53.Controls.Add(rem04)
+            Panel53.Controls.Add(New PanReminder)
             If lbDelayed.Items.Count = 4 Then
                 Exit Sub
             End If
             If specEfekty = "True" Then Me.Refresh()
             ItemDelayed = 4
-            Dim rem05 As New PanReminder
-            Panel54.Controls.Add(rem05)
+            Panel54.Controls.Add(New PanReminder)
             If lbDelayed.Items.Count = 5 Then
                 Exit Sub
             End If
             If specEfekty = "True" Then Me.Refresh()
             ItemDelayed = 5
-            Dim rem06 As New PanReminder
-            Panel55.Controls.Add(rem06)
+            Panel55.Controls.Add(New PanReminder)
             If lbDelayed.Items.Count = 6 Then
                 Exit Sub
             End If
             If specEfekty = "True" Then Me.Refresh()
             ItemDelayed = 6
-            Dim rem07 As New PanReminder
-            Panel56.Controls.Add(rem07)
+            Panel56.Controls.Add(New PanReminder)
             If lbDelayed.Items.Count = 7 Then
                 Exit Sub
             End If
             If specEfekty = "True" Then Me.Refresh()
             ItemDelayed = 7
-            Dim rem08 As New PanReminder
-            Panel57.Controls.Add(rem08)
+            Panel57.Controls.Add(New PanReminder)
             If lbDelayed.Items.Count = 8 Then
                 Exit Sub
             End If
             If specEfekty = "True" Then Me.Refresh()
             ItemDelayed = 8
-            Dim rem09 As New PanReminder
-            Panel58.Controls.Add(rem09)
+            Panel58.Controls.Add(New PanReminder)
             If lbDelayed.Items.Count = 9 Then
                 Exit Sub
             End If
             If specEfekty = "True" Then Me.Refresh()
             ItemDelayed = 9
-            Dim rem10 As New PanReminder
-            Panel59.Controls.Add(rem10)
+            Panel59.Controls.Add(New PanReminder)
             If lbDelayed.Items.Count = 10 Then
                 Exit Sub
             End If
             If specEfekty = "True" Then Me.Refresh()
             ItemDelayed = 10
-            Dim rem11 As New PanReminder
-            Panel60.Controls.Add(rem11)
+            Panel60.Controls.Add(New PanReminder)
             If lbDelayed.Items.Count = 11 Then
                 Exit Sub
             End If
             If specEfekty = "True" Then Me.Refresh()
             ItemDelayed = 11
-            Dim rem12 As New PanReminder
-            Panel61.Controls.Add(rem12)
+            Panel61.Controls.Add(New PanReminder)
             If lbDelayed.Items.Count = 12 Then
                 Exit Sub
             End If
             If specEfekty = "True" Then Me.Refresh()
             ItemDelayed = 12
-            Dim rem13 As New PanReminder
-            Panel62.Controls.Add(rem13)
+            Panel62.Controls.Add(New PanReminder)
             If lbDelayed.Items.Count = 13 Then
                 Exit Sub
             End If
             If specEfekty = "True" Then Me.Refresh()
             ItemDelayed = 13
-            Dim rem14 As New PanReminder
-            Panel63.Controls.Add(rem14)
+            Panel63.Controls.Add(New PanReminder)
             If lbDelayed.Items.Count = 14 Then
                 Exit Sub
             End If
             If specEfekty = "True" Then Me.Refresh()
             ItemDelayed = 14
-            Dim rem15 As New PanReminder
-            Panel64.Controls.Add(rem15)
+            Panel64.Controls.Add(New PanReminder)
             If lbDelayed.Items.Count = 15 Then
                 Exit Sub
             End If
             If specEfekty = "True" Then Me.Refresh()
             ItemDelayed = 15
-            Dim rem16 As New PanReminder
-            Panel65.Controls.Add(rem16)
+            Panel65.Controls.Add(New PanReminder)
             If lbDelayed.Items.Count = 16 Then
                 Exit Sub
             End If
             If specEfekty = "True" Then Me.Refresh()
             ItemDelayed = 16
-            Dim rem17 As New PanReminder
-            Panel66.Controls.Add(rem17)
+            Panel66.Controls.Add(New PanReminder)
             If lbDelayed.Items.Count = 17 Then
                 Exit Sub
             End If
             If specEfekty = "True" Then Me.Refresh()
             ItemDelayed = 17
-            Dim rem18 As New PanReminder
-            Panel67.Controls.Add(rem18)
+            Panel67.Controls.Add(New PanReminder)
             If lbDelayed.Items.Count = 18 Then
                 Exit Sub
             End If
             If specEfekty = "True" Then Me.Refresh()
             ItemDelayed = 18
-            Dim rem19 As New PanReminder
-            Panel68.Controls.Add(rem19)
+            Panel68.Controls.Add(New PanReminder)
             If lbDelayed.Items.Count = 19 Then
                 Exit Sub
             End If
             If specEfekty = "True" Then Me.Refresh()
             ItemDelayed = 19
-            Dim rem20 As New PanReminder
-            Panel69.Controls.Add(rem20)
+            Panel69.Controls.Add(New PanReminder)
             If lbDelayed.Items.Count = 20 Then
                 Exit Sub
             End If
             If specEfekty = "True" Then Me.Refresh()
             ItemDelayed = 20
-            Dim rem21 As New PanReminder
-            Panel70.Controls.Add(rem21)
+            Panel70.Controls.Add(New PanReminder)
             If lbDelayed.Items.Count = 21 Then
                 Exit Sub
             End If
             If specEfekty = "True" Then Me.Refresh()
             ItemDelayed = 21
-            Dim rem22 As New PanReminder
-            Panel71.Controls.Add(rem22)
+            Panel71.Controls.Add(New PanReminder)
             If lbDelayed.Items.Count = 22 Then
                 Exit Sub
             End If
             If specEfekty = "True" Then Me.Refresh()
             ItemDelayed = 22
-            Dim rem23 As New PanReminder
-            Panel72.Controls.Add(rem23)
+            Panel72.Controls.Add(New PanReminder)
             If lbDelayed.Items.Count = 23 Then
                 Exit Sub
             End If
             If specEfekty = "True" Then Me.Refresh()
             ItemDelayed = 23
-            Dim rem24 As New PanReminder
-            Panel73.Controls.Add(rem24)
+            Panel73.Controls.Add(New PanReminder)
             If lbDelayed.Items.Count = 24 Then
                 Exit Sub
             End If
             If specEfekty = "True" Then Me.Refresh()
             ItemDelayed = 24
-            Dim rem25 As New PanReminder
-            Panel74.Controls.Add(rem25)
+            Panel74.Controls.Add(New PanReminder)
             If lbDelayed.Items.Count = 25 Then
                 Exit Sub
             End If
@@ -299,7 +274,7 @@ Partial Public Class Form1
 
     Private Sub KryptonButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         InternCommand = "Možnosti okna"
-        myGoldMenuButton.Checked = CType(2, ComponentFactory.Krypton.Toolkit.ButtonCheckState)
+        myGoldMenuButton.Checked = ButtonCheckState.Checked
         ProgramForm.ShowDialog()
     End Sub
 
@@ -374,12 +349,12 @@ Partial Public Class Form1
 
     Private Sub cmiOProgramu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmiOProgramu.Click
         InternCommand = "O programu"
-        myGoldMenuButton.Checked = CType(2, ComponentFactory.Krypton.Toolkit.ButtonCheckState)
+        myGoldMenuButton.Checked = ButtonCheckState.Checked
         ProgramForm.ShowDialog()
     End Sub
 
     Private Sub KryptonButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        myGoldMenuButton.Checked = CType(2, ComponentFactory.Krypton.Toolkit.ButtonCheckState)
+        myGoldMenuButton.Checked = ButtonCheckState.Checked
         Starter.ShowDialog()
     End Sub
 
@@ -389,7 +364,7 @@ Partial Public Class Form1
 
     Private Sub cmiMožnostiOkna_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmiMožnostiOkna.Click
         InternCommand = "Možnosti okna"
-        myGoldMenuButton.Checked = CType(2, ComponentFactory.Krypton.Toolkit.ButtonCheckState)
+        myGoldMenuButton.Checked = ButtonCheckState.Checked
         ProgramForm.ShowDialog()
     End Sub
 
@@ -424,8 +399,7 @@ Partial Public Class Form1
         Catch ex As Exception
             KryptonGroup1.StateCommon.Back.Image = My.Resources.point_header
         End Try
-        Dim imgRM As Integer = iniImport.ReadInteger("Export", lblNázev.Text, 99)
-        Select Case imgRM
+        Select Case iniImport.ReadInteger("Export", lblNázev.Text, 99)
             Case 6 : lblNázev.Values.Image = My.Resources.E900
             Case 5 : lblNázev.Values.Image = My.Resources.E901
             Case 4 : lblNázev.Values.Image = My.Resources.E902
@@ -453,7 +427,7 @@ Partial Public Class Form1
     ''' <summary>The 75 slots of the three columns, gp001 first and then Panel1 to Panel74.</summary>
     Private Function Slot(index As Integer) As Panel
         If index = 0 Then Return gp001
-        Return CType(KryptonPanel1.Controls.Find("Panel" & index, True)(0), Panel)
+        Return KryptonPanel1.Controls.Find("Panel" & index, True)(0)
     End Function
 
     Sub ClearPanels()

@@ -66,7 +66,7 @@ Partial Public Class Form1
                     KryptonMessageBox.Show("Chyba: " & ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End Try
             Case "FA"
-                Dim složka As String = CType(My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Microsoft\Windows\CurrentVersion\Explorer\Shell Folders", "Common Startup", "nothing"), String)
+                Dim složka As String = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Microsoft\Windows\CurrentVersion\Explorer\Shell Folders", "Common Startup", "nothing")
                 Try
                     My.Computer.FileSystem.GetFiles(složka)
                 Catch ex As Exception
@@ -138,7 +138,7 @@ Partial Public Class Form1
                     KryptonMessageBox.Show("Chyba: " & ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End Try
             Case "FA"
-                Dim složka As String = CType(My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Microsoft\Windows\CurrentVersion\Explorer\Shell Folders", "Common Startup", "nothing"), String)
+                Dim složka As String = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Microsoft\Windows\CurrentVersion\Explorer\Shell Folders", "Common Startup", "nothing")
                 Try
                     My.Computer.FileSystem.GetFiles(složka)
                 Catch ex As Exception
@@ -212,7 +212,7 @@ Partial Public Class Form1
                         KryptonMessageBox.Show("Chyba: " & ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
                     End Try
                 Case "FA"
-                    Dim složka As String = CType(My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Microsoft\Windows\CurrentVersion\Explorer\Shell Folders", "Common Startup", "nothing"), String)
+                    Dim složka As String = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Microsoft\Windows\CurrentVersion\Explorer\Shell Folders", "Common Startup", "nothing")
                     Try
                         My.Computer.FileSystem.GetFiles(složka)
                     Catch ex As Exception
@@ -276,7 +276,7 @@ Partial Public Class Form1
                         KryptonMessageBox.Show("Chyba: " & ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
                     End Try
                 Case "FA"
-                    Dim složka As String = CType(My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Microsoft\Windows\CurrentVersion\Explorer\Shell Folders", "Common Startup", "nothing"), String)
+                    Dim složka As String = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Microsoft\Windows\CurrentVersion\Explorer\Shell Folders", "Common Startup", "nothing")
                     Try
                         My.Computer.FileSystem.GetFiles(složka)
                     Catch ex As Exception
@@ -331,7 +331,7 @@ Partial Public Class Form1
     ''' <summary>The startup folder for a "from" code: FA is the common one, FC the user's.</summary>
     Private Function StartupFolder(from As String) As String
         If from = "FC" Then Return System.Environment.GetFolderPath(Environment.SpecialFolder.Startup)
-        Return CType(My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Microsoft\Windows\CurrentVersion\Explorer\Shell Folders", "Common Startup", "nothing"), String)
+        Return My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Microsoft\Windows\CurrentVersion\Explorer\Shell Folders", "Common Startup", "nothing")
     End Function
 
     ''' <summary>

@@ -110,7 +110,7 @@ Public Class Starter
                     ' arguments, e.g. FP "C:\a.exe" -x "a b" with CP C:\a.exe gives -x "a b". Only the
                     ' quotes and spaces before the arguments are removed.
                     Params(2) = Params(0).Replace(iniSaveD.ReadString(ListBox1.Items.Item(lastStart).ToString.Remove(0, 4), "CP", ""), """")
-                    Params(2) = Params(2).ToString.TrimStart(""""c).Trim()
+                    Params(2) = Params(2).TrimStart(""""c).Trim()
                     Process.Start(iniSaveD.ReadString(ListBox1.Items.Item(lastStart).ToString.Remove(0, 4), "CP", ""), Params(2))
 
                     ' Counts only successful starts. If one fails, the done state is never reached
@@ -118,7 +118,7 @@ Public Class Starter
                     spuštěno(0) += 1
                     ' Late-bound addition, e.g. "45" + 7 gives 52, so the window closes seven
                     ' seconds after the last start.
-                    spuštěno(1) = CDbl(lblSekunda.Text + 7)
+                    spuštěno(1) = lblSekunda.Text + 7
 
                 Catch ex As Exception
                     lblChyba.Text = "Chyba: " & ex.Message
