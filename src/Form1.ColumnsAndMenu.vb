@@ -292,7 +292,7 @@ Partial Public Class Form1
         Me.WindowState = FormWindowState.Normal
     End Sub
 
-    Public Sub zápsiJumplistu()
+    Public Sub zápisJumplistu()
         Try
             MYjumplist = Microsoft.WindowsAPICodePack.Taskbar.JumpList.CreateJumpList()
             MYjumplist.ClearAllUserTasks()
