@@ -413,15 +413,11 @@ Partial Public Class Form1
     End Sub
 
     Public Function iconimage(ByVal path As String, ByVal width As Integer, ByVal height As Integer) As Image
-        Try
-            Using ico As Icon = Icon.ExtractAssociatedIcon(path), img As Image = ico.ToBitmap
-                iconimage = New Bitmap(img, width, height)
-            End Using
-            ikona = iconimage
-        Catch ex As Exception
-            ' The caller shows its placeholder rather than the icon of the entry before.
-            Throw
-        End Try
+        ' A failure throws, so the caller shows its placeholder rather than the icon of the entry before.
+        Using ico As Icon = Icon.ExtractAssociatedIcon(path), img As Image = ico.ToBitmap
+            iconimage = New Bitmap(img, width, height)
+        End Using
+        ikona = iconimage
     End Function
 
     ''' <summary>The 75 slots of the three columns, gp001 first and then Panel1 to Panel74.</summary>

@@ -161,16 +161,10 @@ Public Class Starter
     ''' loaded.
     ''' </summary>
     Public Function iconimage(ByVal path As String, ByVal width As Integer, ByVal height As Integer) As Image
-        Dim bmp As Image = Nothing
-        Try
-            Using exeIcon As Icon = System.Drawing.Icon.ExtractAssociatedIcon(path), full As Image = exeIcon.ToBitmap
-                bmp = New Bitmap(full, width, height)
-            End Using
-            ikona = bmp
-        Catch ex As Exception
-            Throw
-        End Try
-        Return bmp
+        Using exeIcon As Icon = System.Drawing.Icon.ExtractAssociatedIcon(path), full As Image = exeIcon.ToBitmap
+            ikona = New Bitmap(full, width, height)
+        End Using
+        Return ikona
     End Function
 
     Private Sub ButtonSpecAny2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonSpecAny2.Click
